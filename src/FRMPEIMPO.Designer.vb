@@ -15,56 +15,56 @@ Partial Class FRMPEIMPO
     'Richiesto da Progettazione Windows Form
     Private components As System.ComponentModel.IContainer
 
-    Public WithEvents NtsBarManager1 As CTLLIBRARY.NTSBarManager
-    Public WithEvents tlbMain As CTLLIBRARY.NTSBar
-    Public WithEvents tlbGuida As CTLLIBRARY.NTSBarButtonItem
-    Public WithEvents tlbEsci As CTLLIBRARY.NTSBarButtonItem
+    Public WithEvents NtsBarManager1 As SytaVan.NTSBarManager
+    Public WithEvents tlbMain As SytaVan.NTSBar
+    Public WithEvents tlbGuida As SytaVan.NTSBarButtonItem
+    Public WithEvents tlbEsci As SytaVan.NTSBarButtonItem
     Public WithEvents barDockControlTop As DevExpress.XtraBars.BarDockControl
     Public WithEvents barDockControlBottom As DevExpress.XtraBars.BarDockControl
     Public WithEvents barDockControlLeft As DevExpress.XtraBars.BarDockControl
     Public WithEvents barDockControlRight As DevExpress.XtraBars.BarDockControl
-    Public WithEvents GridColumn1_259_1 As CTLLIBRARY.NTSGridColumn
-    Public WithEvents GridColumn1_649_2 As CTLLIBRARY.NTSGridColumn
-    Public WithEvents GridColumn1_993_3 As CTLLIBRARY.NTSGridColumn
-    Public WithEvents GridColumn1_368_4 As CTLLIBRARY.NTSGridColumn
-    Public WithEvents GridColumn1_759_5 As CTLLIBRARY.NTSGridColumn
-    Public WithEvents GridColumn1_134_6 As CTLLIBRARY.NTSGridColumn
-    Public WithEvents GridColumn1_477_7 As CTLLIBRARY.NTSGridColumn
-    Public WithEvents GridColumn1_852_8 As CTLLIBRARY.NTSGridColumn
-    Public WithEvents GridColumn1_212_9 As CTLLIBRARY.NTSGridColumn
-    Public WithEvents GridColumn1_602_10 As CTLLIBRARY.NTSGridColumn
-    Public WithEvents GridColumn1_993_11 As CTLLIBRARY.NTSGridColumn
-    Public WithEvents GridColumn1_368_12 As CTLLIBRARY.NTSGridColumn
-    Public WithEvents GridColumn1_743_13 As CTLLIBRARY.NTSGridColumn
-    Public WithEvents GridColumn1_87_14 As CTLLIBRARY.NTSGridColumn
-    Public WithEvents GridColumn1_477_15 As CTLLIBRARY.NTSGridColumn
-    Public WithEvents GridColumn1_915_16 As CTLLIBRARY.NTSGridColumn
-    Public WithEvents tlbImportaFile As CTLLIBRARY.NTSBarButtonItem
-    Public WithEvents pnImpo As CTLLIBRARY.NTSPanel
-    Public WithEvents lbFile As CTLLIBRARY.NTSLabel
-    Public WithEvents edFile As CTLLIBRARY.NTSTextBoxStr
-    Public WithEvents lbCampoAnagraCodRif As CTLLIBRARY.NTSLabel
-    Public WithEvents edCampoAnagraCodRif As CTLLIBRARY.NTSTextBoxStr
-    Public WithEvents tlbControllaFile As CTLLIBRARY.NTSBarButtonItem
+    Public WithEvents GridColumn1_259_1 As SytaVan.NTSGridColumn
+    Public WithEvents GridColumn1_649_2 As SytaVan.NTSGridColumn
+    Public WithEvents GridColumn1_993_3 As SytaVan.NTSGridColumn
+    Public WithEvents GridColumn1_368_4 As SytaVan.NTSGridColumn
+    Public WithEvents GridColumn1_759_5 As SytaVan.NTSGridColumn
+    Public WithEvents GridColumn1_134_6 As SytaVan.NTSGridColumn
+    Public WithEvents GridColumn1_477_7 As SytaVan.NTSGridColumn
+    Public WithEvents GridColumn1_852_8 As SytaVan.NTSGridColumn
+    Public WithEvents GridColumn1_212_9 As SytaVan.NTSGridColumn
+    Public WithEvents GridColumn1_602_10 As SytaVan.NTSGridColumn
+    Public WithEvents GridColumn1_993_11 As SytaVan.NTSGridColumn
+    Public WithEvents GridColumn1_368_12 As SytaVan.NTSGridColumn
+    Public WithEvents GridColumn1_743_13 As SytaVan.NTSGridColumn
+    Public WithEvents GridColumn1_87_14 As SytaVan.NTSGridColumn
+    Public WithEvents GridColumn1_477_15 As SytaVan.NTSGridColumn
+    Public WithEvents GridColumn1_915_16 As SytaVan.NTSGridColumn
+    Public WithEvents tlbImportaFile As SytaVan.NTSBarButtonItem
+    Public WithEvents pnImpo As SytaVan.NTSPanel
+    Public WithEvents lbFile As SytaVan.NTSLabel
+    Public WithEvents edFile As SytaVan.NTSTextBoxStr
+    Public WithEvents lbCampoAnagraCodRif As SytaVan.NTSLabel
+    Public WithEvents edCampoAnagraCodRif As SytaVan.NTSTextBoxStr
+    Public WithEvents tlbControllaFile As SytaVan.NTSBarButtonItem
 
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(FRMPEIMPO))
-        Me.NtsBarManager1 = New CTLLIBRARY.NTSBarManager
-        Me.tlbMain = New CTLLIBRARY.NTSBar
-        Me.tlbImportaFile = New CTLLIBRARY.NTSBarButtonItem
-        Me.tlbGuida = New CTLLIBRARY.NTSBarButtonItem
-        Me.tlbEsci = New CTLLIBRARY.NTSBarButtonItem
+        Me.NtsBarManager1 = New SytaVan.NTSBarManager
+        Me.tlbMain = New SytaVan.NTSBar
+        Me.tlbImportaFile = New SytaVan.NTSBarButtonItem
+        Me.tlbGuida = New SytaVan.NTSBarButtonItem
+        Me.tlbEsci = New SytaVan.NTSBarButtonItem
         Me.barDockControlTop = New DevExpress.XtraBars.BarDockControl
         Me.barDockControlBottom = New DevExpress.XtraBars.BarDockControl
         Me.barDockControlLeft = New DevExpress.XtraBars.BarDockControl
         Me.barDockControlRight = New DevExpress.XtraBars.BarDockControl
-        Me.pnImpo = New CTLLIBRARY.NTSPanel
-        Me.lbCampoAnagraCodRif = New CTLLIBRARY.NTSLabel
-        Me.lbFile = New CTLLIBRARY.NTSLabel
-        Me.edCampoAnagraCodRif = New CTLLIBRARY.NTSTextBoxStr
-        Me.edFile = New CTLLIBRARY.NTSTextBoxStr
-        Me.tlbControllaFile = New CTLLIBRARY.NTSBarButtonItem
+        Me.pnImpo = New SytaVan.NTSPanel
+        Me.lbCampoAnagraCodRif = New SytaVan.NTSLabel
+        Me.lbFile = New SytaVan.NTSLabel
+        Me.edCampoAnagraCodRif = New SytaVan.NTSTextBoxStr
+        Me.edFile = New SytaVan.NTSTextBoxStr
+        Me.tlbControllaFile = New SytaVan.NTSBarButtonItem
         CType(Me.dttSmartArt, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.NtsBarManager1, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.pnImpo, System.ComponentModel.ISupportInitialize).BeginInit()
