@@ -27,6 +27,33 @@ Partial Public Class CLEPEM770
     Public strAsseTiposost As String = ""
     Public bAsseAnnullato As Boolean
 
+    'Ricerca, descrizione, elaborazione
+    Public lSeceIDElab As Integer
+    Public bSeceAnnullato As Boolean
+    Public strDescDescriz As String = ""
+    Public bDescAnnullato As Boolean
+    Public bDisabEstrazTelematico As Boolean
+    Public nRighAnno As Integer
+    Public nAnnoCertificazioneUnica As Integer
+    Public strNomeFileCU As String = ""
+    Public strNomeFileLOG As String = ""
+    Public lCountLog As Integer
+    Public bNoDatiEstratti As Boolean
+    Public bInImportAscii As Boolean
+    Public bInInserimentoConto As Boolean
+
+    'Frontespizio e opzioni del file telematico (FRMPEDATI)
+    Public bDatiAnnullato As Boolean
+    Public bDatiGenera As Boolean
+    Public bDatiInviaEmail As Boolean
+    Public bDatiStampaModello As Boolean
+    Public bDatiZipFile As Boolean
+    Public strDatiEmail1 As String = ""
+    Public strDatiEmail2 As String = ""
+    Public strDatiPath As String = ""
+    Public lDatiNumero As Integer
+    Public nDatiTipoModello As Integer
+
     ''' <summary>Creates the data-access class by name, as the host creates its classes.</summary>
     Public Overrides Function Init(ByRef App As CLE__APP, ByRef oScriptEngine As INT__SCRIPT, ByRef oCleLbmenu As Object, ByVal strTabella As String,
                                    ByVal bRemoting As Boolean, ByVal strRemoteServer As String, ByVal strRemotePort As String) As Boolean
@@ -39,5 +66,79 @@ Partial Public Class CLEPEM770
         End If
         oCldM770 = CType(oTmp, CLDPEM770)
         Return oCldM770.Init(oApp, oScriptEngine, oCleLbmenu, strTabella, bRemoting, strRemoteServer, strRemotePort)
+    End Function
+
+    Public Function LeggiDatiDitta(ByVal strDitta As String) As Boolean
+        Throw New NotImplementedException
+    End Function
+
+    Public Function SelezionaDati(ByVal strDescriz As String, ByVal bAnno As Boolean, ByVal nAnno As Integer, ByRef ds As DataSet) As Boolean
+        Throw New NotImplementedException
+    End Function
+
+    Public Function DecodificaIDElab(ByVal lIDElab As Integer, ByRef strDescriz As String) As Boolean
+        Throw New NotImplementedException
+    End Function
+
+    Public Function RitornaAnno() As Integer
+        Throw New NotImplementedException
+    End Function
+
+    Public Function RitornaAnnoIDElaborazione(ByVal lIDElab As Integer) As Integer
+        Throw New NotImplementedException
+    End Function
+
+    Public Function CheckEsistenzaCURIGHEPerAnno(ByVal nAnno As Integer) As Boolean
+        Throw New NotImplementedException
+    End Function
+
+    Public Function CancellazioneCURIGHEPerAnno(ByVal nAnno As Integer, ByVal lIDElab As Integer) As Boolean
+        Throw New NotImplementedException
+    End Function
+
+    Public Function DuplicaCertificazioneUnica(ByVal lIDElabOrig As Integer, ByRef lIDElabNuovo As Integer) As Boolean
+        Throw New NotImplementedException
+    End Function
+
+    Public Function AssegnaDescrizione(ByVal lIDElab As Integer, ByVal strDescriz As String) As Boolean
+        Throw New NotImplementedException
+    End Function
+
+    Public Function CheckEsistenzaRitenut(ByVal lProgr As Integer) As Boolean
+        Throw New NotImplementedException
+    End Function
+
+    Public Function VerificaCampoAnagra(ByVal strCampo As String) As Boolean
+        Throw New NotImplementedException
+    End Function
+
+    Public Function CercaContoFornitoreDaCodiceFiscale(ByVal strDitta As String, ByVal strCodFis As String) As Integer
+        Throw New NotImplementedException
+    End Function
+
+    Public Function CercaContoFornitoreDaPartitaIVA(ByVal strDitta As String, ByVal strPartitaIva As String) As Integer
+        Throw New NotImplementedException
+    End Function
+
+    Public Function CercaContoFornitoreDaCodiceRiferimento(ByVal strDitta As String, ByVal strCodRif As String, ByVal strCampoRif As String) As Integer
+        Throw New NotImplementedException
+    End Function
+
+    Public Function RitornaCURIGHE_Raggr(ByVal lIDElab As Integer, ByRef bTiposostA As Boolean, ByRef bTiposostS As Boolean, ByRef dtt As DataTable) As Boolean
+        Throw New NotImplementedException
+    End Function
+
+    Public Function RitornaCURIGHE_D(ByVal dtrT As DataRow, ByRef dtT As DataTable) As Boolean
+        Throw New NotImplementedException
+    End Function
+
+    Public Function AggiornaFrontespizio(ByVal bPersonaFisica As Boolean, ByVal strBcodfis As String, ByVal strBcognome As String, ByVal strBnome As String,
+                                         ByVal strDcomune As String, ByVal strDprov As String, ByVal strDcap As String, ByVal strDindir As String,
+                                         ByVal strDcodatt As String, ByVal strBtel As String, ByVal strBemail As String, ByVal strBcodfisappr As String,
+                                         ByVal nBcodcarrappr As Integer, ByVal strBcodfisentedich As String, ByVal strBcognrappr As String,
+                                         ByVal strBnomerappr As String, ByVal bBfirma As Boolean, ByVal strDdatfirm As String,
+                                         ByVal strBcodfisinter As String, ByVal bBimpinter As Boolean, ByVal strBdatimp As String,
+                                         ByVal bBfirmaimp As Boolean) As Boolean
+        Throw New NotImplementedException
     End Function
 End Class
