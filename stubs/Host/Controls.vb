@@ -173,6 +173,15 @@ Namespace SytaVan
     ''' <summary>A check edit in radio style: radio buttons in one container exclude each other.</summary>
     Public Class NTSRadioButton
         Inherits RadioButton
+        ''' <summary>The check edit shows the caption and font of its editor settings.</summary>
+        Protected Overrides Sub OnCreateControl()
+            If Properties.Caption <> "" Then
+                Text = Properties.Caption
+                AutoSize = True
+            End If
+            If Properties.Appearance.Font IsNot Nothing Then Font = Properties.Appearance.Font
+            MyBase.OnCreateControl()
+        End Sub
         Public ReadOnly Property Properties As New RepositoryItem
         Public Property NTSCheckValue As String = "S"
         Public Property Caption As String = ""
@@ -192,6 +201,15 @@ Namespace SytaVan
 
     Public Class NTSCheckBox
         Inherits CheckBox
+        ''' <summary>The check edit shows the caption and font of its editor settings.</summary>
+        Protected Overrides Sub OnCreateControl()
+            If Properties.Caption <> "" Then
+                Text = Properties.Caption
+                AutoSize = True
+            End If
+            If Properties.Appearance.Font IsNot Nothing Then Font = Properties.Appearance.Font
+            MyBase.OnCreateControl()
+        End Sub
         Public ReadOnly Property Properties As New RepositoryItem
         Public Property NTSCheckValue As String = "S"
         Public Property NTSUnCheckValue As String = "N"

@@ -55,22 +55,25 @@ Namespace SytaVan
 
         Protected Overrides Sub OnActivated(ByVal e As EventArgs)
             MyBase.OnActivated(e)
-            If Not bActivated Then
-                bActivated = True
-                RaiseEvent ActivatedFirst(Me, EventArgs.Empty)
-            End If
+            RaiseActivatedFirst()
         End Sub
 
+        Private Sub RaiseActivatedFirst()
+            If bActivated Then Return
+            bActivated = True
+            RaiseEvent ActivatedFirst(Me, EventArgs.Empty)
+        End Sub
+
+        ''' <summary>
+        ''' Shown also counts as the first activation: without a window manager (Xvfb) X11 does not
+        ''' always activate a new window.
+        ''' </summary>
         Protected Overrides Sub OnShown(ByVal e As EventArgs)
             MyBase.OnShown(e)
+            RaiseActivatedFirst()
             Dim q As Queue(Of Action(Of Form)) = Nothing
             If Modal AndAlso ModalAnswers.TryGetValue(Name, q) AndAlso q.Count > 0 Then
-                Dim answer As Action(Of Form) = q.Dequeue()
-                If Not bActivated Then
-                    bActivated = True
-                    RaiseEvent ActivatedFirst(Me, EventArgs.Empty)
-                End If
-                answer(Me)
+                q.Dequeue()(Me)
                 If Visible Then Close()
             End If
         End Sub
