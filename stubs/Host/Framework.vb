@@ -347,6 +347,7 @@ Namespace SytaVan
                     dt.Load(rd)
                 End Using
             End Using
+            dt.PrimaryKey = Nothing
             For Each c As DataColumn In dt.Columns
                 c.ReadOnly = False
                 c.AllowDBNull = True
