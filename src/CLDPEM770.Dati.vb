@@ -2,7 +2,7 @@
 Partial Public Class CLDPEM770
 
     ''' <summary>One row per payee (cu_dprogr) of the certification: its first row, with every column.</summary>
-    Public Overridable Function RitornaCURIGHE_Raggr(ByVal strDitta As String, ByVal lIDElab As Integer) As DataTable
+    Public Function RitornaCURIGHE_Raggr(ByVal strDitta As String, ByVal lIDElab As Integer) As DataTable
         Return OpenRecordset("SELECT * FROM curighe WHERE codditt = @p0 AND cu_idelab = @p1" &
                              " AND cu_riga = (SELECT MIN(c2.cu_riga) FROM curighe c2 WHERE c2.codditt = curighe.codditt" &
                              " AND c2.cu_idelab = curighe.cu_idelab AND c2.cu_dprogr = curighe.cu_dprogr)" &
@@ -10,7 +10,7 @@ Partial Public Class CLDPEM770
     End Function
 
     ''' <summary>The D data of one payee (its first row) with the supplier's an_persfg.</summary>
-    Public Overridable Function RitornaCURIGHE_D(ByVal strDitta As String, ByVal lIDElab As Integer, ByVal lDprogr As Integer) As DataTable
+    Public Function RitornaCURIGHE_D(ByVal strDitta As String, ByVal lIDElab As Integer, ByVal lDprogr As Integer) As DataTable
         Return OpenRecordset("SELECT curighe.*, anagra.an_persfg FROM curighe" &
                              " LEFT JOIN anagra ON anagra.codditt = curighe.codditt AND anagra.an_conto = curighe.cu_dconto" &
                              " WHERE curighe.codditt = @p0 AND curighe.cu_idelab = @p1 AND curighe.cu_dprogr = @p2" &
@@ -19,7 +19,7 @@ Partial Public Class CLDPEM770
     End Function
 
     ''' <summary>Writes the header onto every row of the certification; returns the rows written.</summary>
-    Public Overridable Function AggiornaFrontespizio(ByVal strDitta As String, ByVal lIDElab As Integer, ByVal strBcodfis As String,
+    Public Function AggiornaFrontespizio(ByVal strDitta As String, ByVal lIDElab As Integer, ByVal strBcodfis As String,
                                                      ByVal strBcognome As String, ByVal strBnome As String, ByVal strBdenom As String,
                                                      ByVal strDcognome As String, ByVal strDnome As String,
                                                      ByVal strDcomune As String, ByVal strDprov As String, ByVal strDcap As String,

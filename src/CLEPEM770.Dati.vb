@@ -9,7 +9,7 @@ Partial Public Class CLEPEM770
     Public Function RitornaCURIGHE_Raggr(ByVal lIDElab As Integer, ByRef bTiposostA As Boolean, ByRef bTiposostS As Boolean, ByRef dtt As DataTable) As Boolean
         bTiposostA = False
         bTiposostS = False
-        dtt = oCldM770.RitornaCURIGHE_Raggr(DittaEntity(), lIDElab)
+        dtt = oCldM770.RitornaCURIGHE_Raggr(strDittaCorrente, lIDElab)
         For Each dtr As DataRow In dtt.Rows
             Select Case NTSCStr(dtr("cu_dtiposost")).Trim.ToUpper
                 Case "A" : bTiposostA = True
@@ -21,7 +21,7 @@ Partial Public Class CLEPEM770
 
     ''' <summary>The D data of the payee of dtrT (a row of RitornaCURIGHE_Raggr), with the supplier's an_persfg.</summary>
     Public Function RitornaCURIGHE_D(ByVal dtrT As DataRow, ByRef dtT As DataTable) As Boolean
-        dtT = oCldM770.RitornaCURIGHE_D(DittaEntity(), NTSCInt(dtrT("cu_idelab")), NTSCInt(dtrT("cu_dprogr")))
+        dtT = oCldM770.RitornaCURIGHE_D(strDittaCorrente, NTSCInt(dtrT("cu_idelab")), NTSCInt(dtrT("cu_dprogr")))
         Return dtT.Rows.Count > 0
     End Function
 
@@ -38,7 +38,7 @@ Partial Public Class CLEPEM770
                                          ByVal strBnomerappr As String, ByVal bBfirma As Boolean, ByVal strDdatfirm As String,
                                          ByVal strBcodfisinter As String, ByVal bBimpinter As Boolean, ByVal strBdatimp As String,
                                          ByVal bBfirmaimp As Boolean) As Boolean
-        oCldM770.AggiornaFrontespizio(DittaEntity(), lSeceIDElab, strBcodfis,
+        oCldM770.AggiornaFrontespizio(strDittaCorrente, lSeceIDElab, strBcodfis,
                                       If(bPersonaFisica, strBcognome, ""), If(bPersonaFisica, strBnome, ""), If(bPersonaFisica, "", strBcognome),
                                       strBcognome, strBnome, strDcomune, strDprov, strDcap, strDindir, strDcodatt, strBtel, strBemail,
                                       strBcodfisappr, nBcodcarrappr.ToString("00"), strBcodfisentedich, strBcognrappr, strBnomerappr,
@@ -51,9 +51,5 @@ Partial Public Class CLEPEM770
     Private Function DataODbNull(ByVal strData As String) As Object
         If strData.Trim = "" Then Return Nothing
         Return NTSCDate(strData)
-    End Function
-
-    Private Function DittaEntity() As String
-        Return oApp.Ditta
     End Function
 End Class
