@@ -100,4 +100,140 @@ Public Class DataTests
             Assert.False(cle.CheckEsistenzaRitenut(99))
         End Using
     End Sub
+    <Fact>
+    Public Sub Sece_SearchesWithAndWithoutYearAndSelects()
+        Using h As New TestHost(True)
+            Certificazione(h, 1, 2014, "CU 2014 ROSSI", 1)
+            Certificazione(h, 2, 2015, "CU 2015 ROSSI", 1, 2)
+            Certificazione(h, 3, 2015, "CU 2015 AGENTI", 3)
+            Dim cle = h.NewEntity()
+            Dim f As New FRMPESECE
+            f.Init(h.Menu, New CLE__CLDP, "PROVA", Nothing)
+            f.InitEntity(cle)
+            f.Show()
+            Application.DoEvents()
+            Assert.True(cle.bSeceAnnullato)
+
+            ' Wildcard mode: "rossi" becomes "*rossi*"; without the year both years are found.
+            f.ckOttimistico.Checked = True
+            f.edDescriz.Text = "rossi"
+            f.cmdRicerca_Click(f.cmdRicerca, EventArgs.Empty)
+            Assert.Equal("*rossi*", f.edDescriz.Text)
+            Assert.Equal(2, f.grvSece.RowCount)
+
+            ' With the year only 2015's.
+            f.ckAnno.Checked = True
+            f.edAnno.Text = "2015"
+            f.cmdRicerca_Click(f.cmdRicerca, EventArgs.Empty)
+            Assert.Equal(1, f.grvSece.RowCount)
+            Assert.Equal(2, NTSCInt(f.grvSece.NTSGetCurrentDataRow()!cu_idelab))
+
+            ' A year below 1900 is refused, a description found nowhere says so.
+            f.edAnno.Text = "1800"
+            f.cmdRicerca_Click(f.cmdRicerca, EventArgs.Empty)
+            Assert.Contains("1900", h.App.MessagesShown.Last)
+            f.edAnno.Text = "2014"
+            f.edDescriz.Text = "*AGENTI*"
+            f.cmdRicerca_Click(f.cmdRicerca, EventArgs.Empty)
+            Assert.Equal("La ricerca non ha restituito nessun risultato.", h.App.MessagesShown.Last)
+            Assert.Equal(0, f.grvSece.RowCount)
+
+            ' Enter on the results selects the current row.
+            f.edAnno.Text = "2015"
+            f.cmdRicerca_Click(f.cmdRicerca, EventArgs.Empty)
+            f.FRMPESECE_KeyDown(f, New KeyEventArgs(Keys.Enter))
+            Assert.False(cle.bSeceAnnullato)
+            Assert.Equal(3, cle.lSeceIDElab)
+            Assert.False(f.Visible)
+
+            ' The wildcard mode is remembered.
+            f = New FRMPESECE
+            f.Init(h.Menu, New CLE__CLDP, "PROVA", Nothing)
+            f.InitEntity(cle)
+            f.Show()
+            Application.DoEvents()
+            Assert.True(f.ckOttimistico.Checked)
+            f.cmdAnnulla_Click(f, EventArgs.Empty)
+            Assert.True(cle.bSeceAnnullato)
+            Assert.False(File.Exists(h.App.ErrorLogFile))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Vsmo_OpensWithholdingOnlyWhenItStillExists()
+        Using h As New TestHost(True)
+            Dim cle = h.NewEntity()
+            Dim f As New FRMPEVSMO
+            f.Init(h.Menu, New CLE__CLDP, "PROVA", Nothing)
+            f.InitEntity(cle)
+            f.dsVsmo = New DataSet
+            Dim dtt As DataTable = h.Sql("SELECT * FROM pagcomp WHERE rt_conto = 40010001 ORDER BY rtp_progr")
+            dtt.TableName = "PAGCOMP"
+            f.dsVsmo.Tables.Add(dtt)
+            f.Show()
+            Application.DoEvents()
+            Assert.Equal(3, f.grvVsmo.RowCount)
+
+            f.tlbApri_ItemClick(f, Nothing)
+            Assert.Equal(1, h.Menu.ChildrenRun.Count)
+            Assert.StartsWith("CLSPEGSRI", h.Menu.ChildrenRun(0))
+
+            ' The payment deleted meanwhile: refused, nothing opened.
+            h.Sql("DELETE FROM pagcomp WHERE rtp_progr = 1")
+            f.tlbApri_ItemClick(f, Nothing)
+            Assert.Equal(1, h.Menu.ChildrenRun.Count)
+            Assert.Contains("Ritenuta inesistente", h.App.MessagesShown.Last)
+            Assert.False(File.Exists(h.App.ErrorLogFile))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Impo_ChecksFieldHandsBackChoicesAndRemembersThem()
+        Using h As New TestHost(True)
+            Dim cle = h.NewEntity()
+            Dim strFile As String = Path.Combine(h.Dir, "import.txt")
+            File.WriteAllText(strFile, "")
+            Dim oPar As New CLE__CLDP
+            Dim f As New FRMPEIMPO
+            f.Init(h.Menu, oPar, "PROVA", Nothing)
+            f.oCleImpo = cle
+            f.Show()
+            Application.DoEvents()
+            Assert.Equal("an_contatt", f.edCampoAnagraCodRif.Text)
+
+            ' A column that is not text is refused and reset.
+            f.edCampoAnagraCodRif.Text = "an_conto"
+            f.edCampoAnagraCodRif_Validated(f.edCampoAnagraCodRif, EventArgs.Empty)
+            Assert.Equal("an_contatt", f.edCampoAnagraCodRif.Text)
+            Assert.Contains("an_conto", h.App.MessagesShown.Last)
+            f.edCampoAnagraCodRif.Text = "an_email"
+            f.edCampoAnagraCodRif_Validated(f.edCampoAnagraCodRif, EventArgs.Empty)
+            Assert.Equal("an_email", f.edCampoAnagraCodRif.Text)
+
+            ' F5 on the file field opens the file picker.
+            NTSOpenFileDialog.TestAnswer = strFile
+            f.edFile.Focus()
+            f.FRMPEIMPO_KeyDown(f, New KeyEventArgs(Keys.F5))
+            Assert.Equal(strFile, f.edFile.Text)
+
+            f.tlbControllaFile_ItemClick(f, Nothing)
+            Assert.Equal(strFile, oPar.strPar1)
+            Assert.Equal("an_email", oPar.strPar2)
+            Assert.False(oPar.bPar1)
+            Assert.False(f.Visible)
+
+            ' The choices are remembered; import hands back bPar1.
+            oPar = New CLE__CLDP
+            f = New FRMPEIMPO
+            f.Init(h.Menu, oPar, "PROVA", Nothing)
+            f.oCleImpo = cle
+            f.Show()
+            Application.DoEvents()
+            Assert.Equal(strFile, f.edFile.Text)
+            Assert.Equal("an_email", f.edCampoAnagraCodRif.Text)
+            f.tlbImportaFile_ItemClick(f, Nothing)
+            Assert.True(oPar.bPar1)
+            Assert.False(File.Exists(h.App.ErrorLogFile))
+        End Using
+    End Sub
 End Class

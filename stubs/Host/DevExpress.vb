@@ -344,7 +344,12 @@ Namespace DevExpress.XtraGrid.Views.Base
     ''' <summary>A view of a grid: the grid stand-in's NTSGridView derives from it.</summary>
     Public Class BaseView
         Inherits Component
+        Implements ISupportInitialize
         Public Property Name As String = ""
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
     End Class
     Public Class FocusedRowChangedEventArgs
         Inherits EventArgs
