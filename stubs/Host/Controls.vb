@@ -227,11 +227,6 @@ Namespace SytaVan
             NTSCheckValue = strCheckValue
             NTSUnCheckValue = strUnCheckValue
         End Sub
-        ''' <summary>The designer's Properties.Caption is the text shown beside the box.</summary>
-        Protected Overrides Sub OnHandleCreated(ByVal e As EventArgs)
-            If Text = "" Then Text = Properties.Caption
-            MyBase.OnHandleCreated(e)
-        End Sub
     End Class
 
     ''' <summary>A drop-down list bound through DataSource, ValueMember and DisplayMember.</summary>
