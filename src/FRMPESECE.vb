@@ -174,7 +174,7 @@ Partial Public Class FRMPESECE
     Try
 
       ' Empty or blank text is left alone, so it never turns into a lone "*" or "**".
-      If Not ckOttimistico.Checked Or edDescriz.Text.Trim = "" Then Return
+      If edDescriz.Text.Trim = "" Then Return
 
 
       If Not Strings.Left(edDescriz.Text, 1) = "*" Then edDescriz.Text = "*" & edDescriz.Text

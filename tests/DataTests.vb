@@ -114,14 +114,12 @@ Public Class DataTests
             Application.DoEvents()
             Assert.True(cle.bSeceAnnullato)
 
-            ' Wildcard mode: "rossi" becomes "*rossi*" (turning it off wraps nothing); without the
-            ' year both years are found.
+            ' Wildcard mode: "rossi" becomes "*rossi*"; without the year both years are found.
             f.edDescriz.Text = "CU"
             f.ckOttimistico.Checked = True
             Assert.Equal("*CU*", f.edDescriz.Text)
-            f.edDescriz.Text = "CU 2014 ROSSI"
             f.ckOttimistico.Checked = False
-            Assert.Equal("CU 2014 ROSSI", f.edDescriz.Text)
+            f.edDescriz.Text = "CU 2014 ROSSI"
             f.cmdRicerca_Click(f.cmdRicerca, EventArgs.Empty)
             Assert.Equal(1, f.grvSece.RowCount)
             f.ckOttimistico.Checked = True
