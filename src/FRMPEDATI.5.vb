@@ -226,7 +226,7 @@ Partial Public Class FRMPEDATI
 			edDdatfirm.Text = ""
 
 			If oMenu.ValCodiceDb(DittaCorrente, DittaCorrente, "TABANAZ", "S", "", oTb, "", "", "") Then
-				bPersonaFisica = (NTSCStr(oTb.Rows(0).Item("tb_azpersfg")).Trim.ToUpper = "S")
+				bPersonaFisica = (NTSCStr(oTb.Rows(0).Item("tb_azpersfg")).Trim.ToUpper = "F")
 			End If
 
 			If oCleM770.RitornaCURIGHE_Raggr(oCleM770.lSeceIDElab, bTiposostA, bTiposostS, dttRaggr) Then

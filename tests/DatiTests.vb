@@ -172,7 +172,7 @@ Public Class DatiTests
             Dim dtD As DataTable = Nothing
             Assert.True(cle.RitornaCURIGHE_D(dtt.Rows(1), dtD))
             Assert.Equal(40010002, CInt(dtD.Rows(0)("cu_dconto")))
-            Assert.Equal("S", dtD.Rows(0)("an_persfg"))
+            Assert.Equal("F", dtD.Rows(0)("an_persfg"))
             Assert.False(cle.RitornaCURIGHE_Raggr(99, bA, bS, dtt))
             Assert.False(bA)
         End Using

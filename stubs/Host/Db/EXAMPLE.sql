@@ -1,13 +1,13 @@
 -- Stand-in example data for the start command: one company, four suppliers with valid tax codes,
 -- payees of both kinds (1 professionals, 2 agents) and their payments of 2014 and 2015.
 INSERT INTO tabanaz (codditt, tb_azrags1, tb_azrags2, tb_azcodf, tb_azpiva, tb_azpersfg, tb_azindir, tb_azcap, tb_azcitta, tb_azprov, tb_azcodcomu, tb_aztel, tb_azemail, tb_azcodatt)
-VALUES ('PROVA', 'ESEMPIO SRL', '', '01234567897', '01234567897', 'N', 'VIA ROMA 1', '20100', 'MILANO', 'MI', 'F205', '0212345678', 'amministrazione@esempio.test', '620100');
+VALUES ('PROVA', 'ESEMPIO SRL', '', '01234567897', '01234567897', 'G', 'VIA ROMA 1', '20100', 'MILANO', 'MI', 'F205', '0212345678', 'amministrazione@esempio.test', '620100');
 
 INSERT INTO anagra (codditt, an_conto, an_descr1, an_persfg, an_cognome, an_nome, an_codfis, an_pariva, an_sesso, an_datnasc, an_citnasc, an_pronasc, an_indir, an_cap, an_citta, an_prov, an_codcomu, an_contatt, an_email) VALUES
-('PROVA', 40010001, 'ROSSI MARIO', 'S', 'ROSSI', 'MARIO', 'RSSMRA70A01H501S', '12345678903', 'M', '1970-01-01', 'ROMA', 'RM', 'VIA VERDI 2', '00100', 'ROMA', 'RM', 'H501', 'R001', 'rossi@esempio.test'),
-('PROVA', 40010002, 'BIANCHI LAURA', 'S', 'BIANCHI', 'LAURA', 'BNCLRA75B42F205N', '', 'F', '1975-02-02', 'MILANO', 'MI', 'VIA DANTE 3', '20100', 'MILANO', 'MI', 'F205', 'B002', 'bianchi@esempio.test'),
-('PROVA', 40010003, 'VERDI GIUSEPPE', 'S', 'VERDI', 'GIUSEPPE', 'VRDGPP65C10L219T', '', 'M', '1965-03-10', 'TORINO', 'TO', 'CORSO FRANCIA 4', '10100', 'TORINO', 'TO', 'L219', 'V003', 'verdi@esempio.test'),
-('PROVA', 40010004, 'NERI PAOLA', 'S', 'NERI', 'PAOLA', 'NREPLA80D15A944J', '', 'F', '1980-04-15', 'BOLOGNA', 'BO', 'VIA EMILIA 5', '40100', 'BOLOGNA', 'BO', 'A944', 'N004', 'neri@esempio.test');
+('PROVA', 40010001, 'ROSSI MARIO', 'F', 'ROSSI', 'MARIO', 'RSSMRA70A01H501S', '12345678903', 'M', '1970-01-01', 'ROMA', 'RM', 'VIA VERDI 2', '00100', 'ROMA', 'RM', 'H501', 'R001', 'rossi@esempio.test'),
+('PROVA', 40010002, 'BIANCHI LAURA', 'F', 'BIANCHI', 'LAURA', 'BNCLRA75B42F205N', '', 'F', '1975-02-02', 'MILANO', 'MI', 'VIA DANTE 3', '20100', 'MILANO', 'MI', 'F205', 'B002', 'bianchi@esempio.test'),
+('PROVA', 40010003, 'VERDI GIUSEPPE', 'F', 'VERDI', 'GIUSEPPE', 'VRDGPP65C10L219T', '', 'M', '1965-03-10', 'TORINO', 'TO', 'CORSO FRANCIA 4', '10100', 'TORINO', 'TO', 'L219', 'V003', 'verdi@esempio.test'),
+('PROVA', 40010004, 'NERI PAOLA', 'F', 'NERI', 'PAOLA', 'NREPLA80D15A944J', '', 'F', '1980-04-15', 'BOLOGNA', 'BO', 'VIA EMILIA 5', '40100', 'BOLOGNA', 'BO', 'A944', 'N004', 'neri@esempio.test');
 
 INSERT INTO d7percip (codditt, pe_conto, pe_7tipo, pe_causale) VALUES
 ('PROVA', 40010001, 1, 'A'),

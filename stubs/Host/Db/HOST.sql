@@ -8,7 +8,7 @@ CREATE TABLE IF NOT EXISTS tabanaz (
   tb_azrags2 TEXT NOT NULL DEFAULT '',
   tb_azcodf TEXT NOT NULL DEFAULT '',
   tb_azpiva TEXT NOT NULL DEFAULT '',
-  tb_azpersfg TEXT NOT NULL DEFAULT 'N',
+  tb_azpersfg TEXT NOT NULL DEFAULT 'G',
   tb_azcognome TEXT NOT NULL DEFAULT '',
   tb_aznome TEXT NOT NULL DEFAULT '',
   tb_sesso TEXT NOT NULL DEFAULT '',
@@ -25,14 +25,14 @@ CREATE TABLE IF NOT EXISTS tabanaz (
   tb_azcodatt TEXT NOT NULL DEFAULT ''
 );
 
--- Customers and suppliers (an_tipo 'F' supplier).
+-- Customers and suppliers (an_tipo 'F' supplier; an_persfg, like tb_azpersfg, 'F' natural person, 'G' company).
 CREATE TABLE IF NOT EXISTS anagra (
   codditt TEXT NOT NULL,
   an_conto INTEGER NOT NULL,
   an_tipo TEXT NOT NULL DEFAULT 'F',
   an_descr1 TEXT NOT NULL DEFAULT '',
   an_descr2 TEXT NOT NULL DEFAULT '',
-  an_persfg TEXT NOT NULL DEFAULT 'N',
+  an_persfg TEXT NOT NULL DEFAULT 'G',
   an_cognome TEXT NOT NULL DEFAULT '',
   an_nome TEXT NOT NULL DEFAULT '',
   an_codfis TEXT NOT NULL DEFAULT '',
