@@ -112,14 +112,17 @@ Namespace SytaVan
         Public Sub GctlApplicaDefaultValue(Optional ByVal bOnlyEmpty As Boolean = False)
         End Sub
 
-        ''' <summary>Shows a control or toolbar item and sets it enabled as asked.</summary>
-        Public Sub GctlSetVisEnab(ByVal oCtrl As Object, ByVal bForceDisable As Boolean)
+        ''' <summary>
+        ''' Shows a control or toolbar item and enables it (the host's per-user rules, which could
+        ''' keep it disabled, are not in the stand-in; the callers pass True or False alike).
+        ''' </summary>
+        Public Sub GctlSetVisEnab(ByVal oCtrl As Object, ByVal bFlag As Boolean)
             If TypeOf oCtrl Is Control Then
                 DirectCast(oCtrl, Control).Visible = True
-                DirectCast(oCtrl, Control).Enabled = Not bForceDisable
+                DirectCast(oCtrl, Control).Enabled = True
             ElseIf TypeOf oCtrl Is DevExpress.XtraBars.BarItem Then
                 DirectCast(oCtrl, DevExpress.XtraBars.BarItem).Visible = True
-                DirectCast(oCtrl, DevExpress.XtraBars.BarItem).Enabled = Not bForceDisable
+                DirectCast(oCtrl, DevExpress.XtraBars.BarItem).Enabled = True
             End If
         End Sub
 

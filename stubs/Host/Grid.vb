@@ -1,5 +1,8 @@
 ' Stand-in for the host's grid (NTSGrid, NTSGridView, NTSGridColumn over the DevExpress grid):
-' a Windows Forms DataGridView that shows the bound rows in the view's columns.
+' a Windows Forms DataGridView that shows the bound rows in the view's columns. The focused row is
+' the bound BindingSource's current row. NTSNuovo moves to the new item row, which holds no data
+' row until a value is entered into it (SetFocusedRowCellValue), so code that adds its own row
+' after NTSNuovo adds just that row.
 Imports System.ComponentModel
 Imports DevExpress.XtraGrid.Columns
 
@@ -51,11 +54,21 @@ Namespace SytaVan
                 Return MyBase.DataSource
             End Get
             Set(ByVal value As Object)
+                Dim bsOld As BindingSource = TryCast(MyBase.DataSource, BindingSource)
+                If bsOld IsNot Nothing Then RemoveHandler bsOld.PositionChanged, AddressOf SourcePositionChanged
                 If _view IsNot Nothing Then _view.BuildColumns()
                 MyBase.DataSource = value
+                Dim bs As BindingSource = TryCast(value, BindingSource)
+                If bs IsNot Nothing Then AddHandler bs.PositionChanged, AddressOf SourcePositionChanged
                 If _view IsNot Nothing Then _view.ApplyAllow()
+                If _view IsNot Nothing Then _view.CheckFocusedRow()
             End Set
         End Property
+
+        ''' <summary>Another current row (set by code or by the user) leaves the new item row.</summary>
+        Private Sub SourcePositionChanged(ByVal sender As Object, ByVal e As EventArgs)
+            If _view IsNot Nothing Then _view.LasciaNuovaRiga()
+        End Sub
 
         Protected Overrides Sub OnCurrentCellChanged(ByVal e As EventArgs)
             MyBase.OnCurrentCellChanged(e)
@@ -227,14 +240,29 @@ Namespace SytaVan
             End Set
         End Property
 
+        ''' <summary>The handle of the new item row.</summary>
+        Public Const NewItemRowHandle As Integer = Integer.MinValue
+        Private bNewItemRow As Boolean
+        Private bCreating As Boolean
+
         Public ReadOnly Property FocusedRowHandle As Integer
             Get
+                If bNewItemRow Then Return NewItemRowHandle
+                Dim bs As BindingSource = Source()
+                If bs IsNot Nothing Then Return If(bs.Count = 0, -1, bs.Position)
                 If GridControl Is Nothing OrElse GridControl.CurrentCell Is Nothing Then Return -1
                 Return GridControl.CurrentCell.RowIndex
             End Get
         End Property
 
+        Friend Sub LasciaNuovaRiga()
+            If bCreating Then Return
+            bNewItemRow = False
+            CheckFocusedRow()
+        End Sub
+
         Friend Sub CheckFocusedRow()
+            If bCreating Then Return
             Dim nNew As Integer = FocusedRowHandle
             If nNew = nFocusedRow Then Return
             Dim nPrev As Integer = nFocusedRow
@@ -244,6 +272,13 @@ Namespace SytaVan
 
         ''' <summary>The data row behind the current grid row, or Nothing.</summary>
         Public Function NTSGetCurrentDataRow() As DataRow
+            If bNewItemRow Then Return Nothing
+            Dim bs As BindingSource = Source()
+            If bs IsNot Nothing Then
+                If bs.Count = 0 OrElse bs.Position < 0 Then Return Nothing
+                Dim drvCur As DataRowView = TryCast(bs.Current, DataRowView)
+                Return If(drvCur Is Nothing, Nothing, drvCur.Row)
+            End If
             If GridControl Is Nothing OrElse GridControl.CurrentRow Is Nothing Then Return Nothing
             Dim drv As DataRowView = TryCast(GridControl.CurrentRow.DataBoundItem, DataRowView)
             If drv Is Nothing Then Return Nothing
@@ -265,22 +300,48 @@ Namespace SytaVan
             Return TryCast(GridControl.DataSource, BindingSource)
         End Function
 
-        ''' <summary>Adds a new row at the bottom and makes it current.</summary>
+        ''' <summary>Moves to the new item row at the bottom (no data row yet) and focuses the grid.</summary>
         Public Sub NTSNuovo(Optional ByVal strUnused As String = "")
             If Not (_allowInsert AndAlso _enabled) Then Return
             Dim bs As BindingSource = Source()
             If bs Is Nothing Then Return
             bs.EndEdit()
-            bs.AddNew()
-            bs.EndEdit()
-            bs.MoveLast()
             Focus()
+            bNewItemRow = True
             CheckFocusedRow()
+        End Sub
+
+        ''' <summary>Enters a value into a column of the focused row; on the new item row this makes the row.</summary>
+        Public Sub SetFocusedRowCellValue(ByVal col As GridColumn, ByVal value As Object)
+            Dim bs As BindingSource = Source()
+            If bs Is Nothing OrElse col Is Nothing Then Return
+            If bNewItemRow Then
+                bCreating = True
+                Try
+                    Dim drv As DataRowView = DirectCast(bs.AddNew(), DataRowView)
+                    drv(col.FieldName) = value
+                    bs.EndEdit()
+                Finally
+                    bCreating = False
+                End Try
+                bNewItemRow = False
+                nFocusedRow = FocusedRowHandle
+            Else
+                Dim dr As DataRow = NTSGetCurrentDataRow()
+                If dr Is Nothing Then Return
+                bs.EndEdit()
+                dr(col.FieldName) = value
+            End If
+            If GridControl IsNot Nothing Then GridControl.Refresh()
         End Sub
 
         ''' <summary>Deletes the current row after confirmation; the row stays as Deleted until saved.</summary>
         Public Function NTSDeleteRigaCorrente(ByVal dc As BindingSource, ByVal bAsk As Boolean, ByRef drNew As DataRow) As Boolean
             drNew = Nothing
+            If bNewItemRow Then
+                LasciaNuovaRiga()
+                Return False
+            End If
             If Not (_allowDelete AndAlso _enabled) OrElse dc Is Nothing OrElse dc.Current Is Nothing Then Return False
             If bAsk AndAlso oMenu IsNot Nothing Then
                 If oMenu.App.MsgBoxInfoYesNo_DefNo(oMenu.App.Tr(Me, 0, "Cancellare la riga corrente?")) = DialogResult.No Then Return False
@@ -294,6 +355,10 @@ Namespace SytaVan
 
         ''' <summary>Before a restore: closes the edit in progress; False when there is no row.</summary>
         Public Function NTSRipristinaRigaCorrenteBefore(ByVal dc As BindingSource) As Boolean
+            If bNewItemRow Then
+                LasciaNuovaRiga()
+                Return False
+            End If
             If dc Is Nothing OrElse dc.Current Is Nothing Then Return False
             dc.EndEdit()
             Return True

@@ -97,10 +97,14 @@ Namespace SytaVan
             Return "(" & strReportFormula & ") And (" & strFormula & ")"
         End Function
 
-        ''' <summary>Starts a program with its arguments.</summary>
+        ''' <summary>Starts a program with its arguments; False when it cannot be started.</summary>
         Public Function NTSProcessStart(ByVal strProg As String, ByVal strArgs As String) As Boolean
-            Process.Start(strProg, """" & strArgs & """")
-            Return True
+            Try
+                Process.Start(strProg, """" & strArgs & """")
+                Return True
+            Catch ex As Exception
+                Return False
+            End Try
         End Function
     End Module
 End Namespace
