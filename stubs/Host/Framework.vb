@@ -344,7 +344,21 @@ Namespace SytaVan
             Dim dt As New DataTable
             Using cmd As SqliteCommand = Command(strSQL, values)
                 Using rd As SqliteDataReader = cmd.ExecuteReader()
-                    dt.Load(rd)
+                    ' Every row of the query, also those sharing the key of the table they come from
+                    ' (DataTable.Load would merge them).
+                    For i As Integer = 0 To rd.FieldCount - 1
+                        Dim strNome As String = rd.GetName(i)
+                        While dt.Columns.Contains(strNome)
+                            strNome &= "1"
+                        End While
+                        dt.Columns.Add(strNome, rd.GetFieldType(i))
+                    Next
+                    While rd.Read()
+                        Dim oValori(rd.FieldCount - 1) As Object
+                        rd.GetValues(oValori)
+                        dt.Rows.Add(oValori)
+                    End While
+                    dt.AcceptChanges()
                 End Using
             End Using
             dt.PrimaryKey = Nothing

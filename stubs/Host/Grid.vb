@@ -83,6 +83,7 @@ Namespace SytaVan
     ''' <summary>The grid's view: its columns, the current row and the row commands.</summary>
     Public Class NTSGridView
         Inherits DevExpress.XtraGrid.Views.Base.BaseView
+        Implements ISupportInitialize
         Private _allowInsert As Boolean = True
         Private _allowUpdate As Boolean = True
         Private _allowDelete As Boolean = True
@@ -106,6 +107,11 @@ Namespace SytaVan
 
         ''' <summary>Raised when the current row changes to another row.</summary>
         Public Event NTSFocusedRowChanged(ByVal sender As Object, ByVal e As DevExpress.XtraGrid.Views.Base.FocusedRowChangedEventArgs)
+
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
 
         Public Sub NTSSetParam(ByVal oMenu As CLE__MENU, ByVal strCaption As String)
             Me.oMenu = oMenu
@@ -243,7 +249,8 @@ Namespace SytaVan
         ''' <summary>The handle of the new item row.</summary>
         Public Const NewItemRowHandle As Integer = Integer.MinValue
         Private bNewItemRow As Boolean
-        Private bCreating As Boolean
+        ''' <summary>While the view itself adds or removes a row: the focused-row event waits until it is done.</summary>
+        Private bSospeso As Boolean
 
         Public ReadOnly Property FocusedRowHandle As Integer
             Get
@@ -256,13 +263,13 @@ Namespace SytaVan
         End Property
 
         Friend Sub LasciaNuovaRiga()
-            If bCreating Then Return
+            If bSospeso Then Return
             bNewItemRow = False
             CheckFocusedRow()
         End Sub
 
         Friend Sub CheckFocusedRow()
-            If bCreating Then Return
+            If bSospeso Then Return
             Dim nNew As Integer = FocusedRowHandle
             If nNew = nFocusedRow Then Return
             Dim nPrev As Integer = nFocusedRow
@@ -316,13 +323,16 @@ Namespace SytaVan
             Dim bs As BindingSource = Source()
             If bs Is Nothing OrElse col Is Nothing Then Return
             If bNewItemRow Then
-                bCreating = True
+                bSospeso = True
                 Try
                     Dim drv As DataRowView = DirectCast(bs.AddNew(), DataRowView)
                     drv(col.FieldName) = value
                     bs.EndEdit()
+                    For i As Integer = 0 To bs.Count - 1
+                        If DirectCast(bs(i), DataRowView).Row Is drv.Row Then bs.Position = i
+                    Next
                 Finally
-                    bCreating = False
+                    bSospeso = False
                 End Try
                 bNewItemRow = False
                 nFocusedRow = FocusedRowHandle
@@ -347,7 +357,12 @@ Namespace SytaVan
                 If oMenu.App.MsgBoxInfoYesNo_DefNo(oMenu.App.Tr(Me, 0, "Cancellare la riga corrente?")) = DialogResult.No Then Return False
             End If
             dc.EndEdit()
-            dc.RemoveCurrent()
+            bSospeso = True
+            Try
+                dc.RemoveCurrent()
+            Finally
+                bSospeso = False
+            End Try
             If dc.Current IsNot Nothing Then drNew = DirectCast(dc.Current, DataRowView).Row
             CheckFocusedRow()
             Return True
