@@ -174,19 +174,13 @@ Partial Public Class FRMPERIGH
 
     ''' <summary>FRMPEDATI; when it comes back asking for the file the window closes, so that the main window writes it.</summary>
     Public Overridable Sub tlbFrontespizio_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles tlbFrontespizio.ItemClick
-        Dim frm As FRMPEDATI = Nothing
         Try
             If Not SalvaRigaRigh(False) OrElse Not SalvaRigaPerc(False) Then Exit Sub
             oCleM770.bDatiGenera = False
-            frm = CType(NTSNewFormModal("FRMPEDATI"), FRMPEDATI)
-            frm.Init(oMenu, New CLE__CLDP, DittaCorrente, Nothing)
-            frm.oCleM770 = oCleM770
-            frm.ShowDialog()
+            ApriFinestra(NTSNewFormModal("FRMPEDATI"))
             If oCleM770.bDatiGenera Then Me.Close()
         Catch ex As Exception
             GestError(ex, Me, "", oApp.InfoError, oApp.ErrorLogFile, True)
-        Finally
-            If frm IsNot Nothing Then frm.Dispose()
         End Try
     End Sub
 
