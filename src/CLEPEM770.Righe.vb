@@ -64,7 +64,7 @@ Partial Public Class CLEPEM770
     End Sub
 
     Private Sub AssegnaDatiAnagra(ByVal dr As DataRow, ByVal drAna As DataRow, ByVal bCodFis As Boolean)
-        Dim bPersona As Boolean = CLN__STD.NTSCStr(drAna!an_persfg) = "S"
+        Dim bPersona As Boolean = CLN__STD.NTSCStr(drAna!an_persfg) = "F"
         Dim bEstero As Boolean = CLN__STD.NTSCInt(drAna!an_stato) <> 0
         dr!xx_dconto = drAna!an_descr1
         If bCodFis Then
