@@ -338,12 +338,12 @@ Partial Public Class FRMPEM770
     Public Overridable Sub ScriviRigaA(ByVal nAnno As Integer)
         '
         Try
-            ' Only 2015 and 2016 have a layout. Any other year writes no A record and shows no
-            ' message.
+            ' nAnno is the payment year: 2014 writes the 2015 layout and 2015 the 2016 one. Any
+            ' other year writes no A record and shows no message.
             Select Case nAnno
-                Case 2015
+                Case 2014
                     ScriviRigaA_2015()
-                Case 2016
+                Case 2015
                     ScriviRigaA_2016_SINTETICA()
             End Select
         Catch ex As Exception
@@ -421,11 +421,11 @@ Partial Public Class FRMPEM770
     Public Overridable Sub ScriviRigaB(ByVal nAnno As Integer)
         '
         Try
-            ' As with the A record, years other than 2015 and 2016 write no B record.
+            ' As with the A record, payment years other than 2014 and 2015 write no B record.
             Select Case nAnno
-                Case 2015
+                Case 2014
                     ScriviRigaB_2015()
-                Case 2016
+                Case 2015
                     ScriviRigaB_2016_SINTETICA()
             End Select
         Catch ex As Exception

@@ -443,12 +443,12 @@ Partial Public Class FRMPEM770
     Public Overridable Sub ScriviRigaD(ByVal dtrT As System.Data.DataRow, ByVal strCodfis As String, ByVal nAnno As Integer)
         '-------------------------------------------------------------------
         Try
-            ' Only 2015 and 2016 have writers. Any other year matches no Case, so nothing is
-            ' written and no error is raised.
+            ' nAnno is the payment year, as in ScriviRigaH: 2014 has the 2015 writer and 2015 the
+            ' 2016 one. Any other year matches no Case, so nothing is written and no error is raised.
             Select Case nAnno
-                Case 2015
+                Case 2014
                     ScriviRigaD_2015(dtrT, strCodfis)
-                Case 2016
+                Case 2015
                     ScriviRigaD_2016_SINTETICA(dtrT, strCodfis)
             End Select
         Catch ex As System.Exception
