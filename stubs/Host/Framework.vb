@@ -64,6 +64,8 @@ Namespace SytaVan
         Public Property ErrorLogFile As String = ""
         Public Property FormatImporti As String = "#,##0.00"
         Public Property DbFile As String = ""
+        ''' <summary>The host menu that runs the application: the entities reach its settings and reports through it.</summary>
+        Public Property Menu As CLE__MENU
         Public ReadOnly Property User As New CLE__USER
         Public ReadOnly Property ActKey As New CLE__ACTKEY
 
@@ -161,6 +163,7 @@ Namespace SytaVan
 
         Public Sub New(ByVal oApp As CLE__APP)
             App = oApp
+            App.Menu = Me
         End Sub
 
         Public Function Remoting(ByVal strProg As String, ByRef strServer As String, ByRef strPort As String) As Boolean
@@ -269,6 +272,38 @@ Namespace SytaVan
         Public Function ReportPEVai(ByVal nHandle As Integer) As Integer
             ReportLog.Add(oReports(nHandle))
             File.WriteAllText(Path.Combine(App.Dir, "report_" & nHandle & ".txt"), oReports(nHandle))
+            Return 0
+        End Function
+
+        ''' <summary>
+        ''' Runs the report into the given file (export, as the entities print): the request is
+        ''' written as its text lines on one PDF page.
+        ''' </summary>
+        Public Function ReportPEExport(ByVal nHandle As Integer, ByVal strFile As String) As Integer
+            ReportLog.Add(oReports(nHandle))
+            Dim sbText As New System.Text.StringBuilder("BT /F1 8 Tf 30 810 Td 10 TL")
+            For Each strLine As String In oReports(nHandle).Split({vbCrLf}, StringSplitOptions.None)
+                sbText.Append(" (" & strLine.Replace("\", "\\").Replace("(", "\(").Replace(")", "\)") & ") '")
+            Next
+            sbText.Append(" ET")
+            Dim aObj() As String = {"<< /Type /Catalog /Pages 2 0 R >>", "<< /Type /Pages /Kids [3 0 R] /Count 1 >>",
+                                    "<< /Type /Page /Parent 2 0 R /MediaBox [0 0 595 842] /Resources << /Font << /F1 5 0 R >> >> /Contents 4 0 R >>",
+                                    "<< /Length " & sbText.Length & " >>" & vbLf & "stream" & vbLf & sbText.ToString & vbLf & "endstream",
+                                    "<< /Type /Font /Subtype /Type1 /BaseFont /Courier >>"}
+            Dim sbPdf As New System.Text.StringBuilder("%PDF-1.4" & vbLf)
+            Dim lOffsets As New List(Of Integer)
+            For i As Integer = 0 To aObj.Length - 1
+                lOffsets.Add(sbPdf.Length)
+                sbPdf.Append((i + 1) & " 0 obj" & vbLf & aObj(i) & vbLf & "endobj" & vbLf)
+            Next
+            Dim nXref As Integer = sbPdf.Length
+            sbPdf.Append("xref" & vbLf & "0 " & (aObj.Length + 1) & vbLf & "0000000000 65535 f " & vbLf)
+            For Each n As Integer In lOffsets
+                sbPdf.Append(n.ToString("0000000000") & " 00000 n " & vbLf)
+            Next
+            sbPdf.Append("trailer << /Size " & (aObj.Length + 1) & " /Root 1 0 R >>" & vbLf & "startxref" & vbLf & nXref & vbLf & "%%EOF" & vbLf)
+            ' One byte per character, so the offsets above are byte offsets.
+            File.WriteAllText(strFile, sbPdf.ToString, System.Text.Encoding.GetEncoding(28591))
             Return 0
         End Function
     End Class
