@@ -150,7 +150,7 @@ Namespace SytaVan
     ''' <summary>
     ''' The host menu: settings, company change, child programs and the report engine. The report
     ''' engine is a renderer and is not rebuilt: the stand-in records what it is asked and writes it
-    ''' to a text file in the application folder.
+    ''' to a text file in the application folder (or, exported, to the file asked).
     ''' </summary>
     Partial Public Class CLE__MENU
         Public ReadOnly Property App As CLE__APP
