@@ -73,11 +73,16 @@ Namespace SytaVan
         Inherits DevExpress.XtraTab.XtraTabPage
     End Class
 
-    ''' <summary>Text editors: EditValue is the text; OldEditValue the value before the current edit.</summary>
+    ''' <summary>
+    ''' Text editors: EditValue is the text. OldEditValue is the value before the current one: while
+    ''' an edit is pending, the value it started from; once validated (or set by the code while the
+    ''' field is not being edited), the value it replaced, so a refused value can go back.
+    ''' </summary>
     Public Class NTSTextBox
         Inherits TextBox
         Private _old As Object
         Private _prev As String = ""
+        Private _valid As String = ""
         Public ReadOnly Property Properties As New RepositoryItem
         Public Property NTSDbField As String = ""
         Public Property NTSForzaVisZoom As Boolean
@@ -96,22 +101,29 @@ Namespace SytaVan
 
         Public ReadOnly Property OldEditValue As Object
             Get
+                If Text <> _valid Then Return _valid
                 Return _old
             End Get
         End Property
 
         Protected Overrides Sub OnTextChanged(ByVal e As EventArgs)
-            If Not Focused Then _old = _prev
+            If Not Focused Then
+                _old = _prev
+                _valid = Text
+            End If
             _prev = Text
             MyBase.OnTextChanged(e)
         End Sub
         Protected Overrides Sub OnEnter(ByVal e As EventArgs)
-            _old = Text
+            _valid = Text
             MyBase.OnEnter(e)
         End Sub
         Protected Overrides Sub OnValidated(ByVal e As EventArgs)
             MyBase.OnValidated(e)
-            _old = Text
+            If Text <> _valid Then
+                _old = _valid
+                _valid = Text
+            End If
         End Sub
 
         ''' <summary>String field: caption, maximum length (0 none), empty allowed.</summary>
@@ -187,6 +199,11 @@ Namespace SytaVan
         Public Sub NTSSetParam(ByVal oMenu As CLE__MENU, ByVal strCaption As String, ByVal strCheckValue As String)
             Caption = strCaption
             NTSCheckValue = strCheckValue
+        End Sub
+        ''' <summary>The check edit shows the caption of its Properties.</summary>
+        Protected Overrides Sub OnHandleCreated(ByVal e As EventArgs)
+            MyBase.OnHandleCreated(e)
+            If Text = "" Then Text = Properties.Caption
         End Sub
     End Class
 

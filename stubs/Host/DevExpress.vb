@@ -260,9 +260,18 @@ Namespace DevExpress.XtraBars
             If Form Is Nothing Then Return
             For Each oBar As Bar In Bars
                 If oBar.Strip IsNot Nothing Then Continue For
-                oBar.Strip = New ToolStrip With {.Name = oBar.BarName, .Dock = If(oBar.DockStyle = BarDockStyle.Bottom, DockStyle.Bottom, DockStyle.Top)}
+                oBar.Strip = New ToolStrip With {.Name = oBar.BarName, .LayoutStyle = ToolStripLayoutStyle.Flow, .Dock = If(oBar.DockStyle = BarDockStyle.Bottom, DockStyle.Bottom, DockStyle.Top)}
                 AddLinks(oBar.Strip.Items, oBar.LinksPersistInfo, False)
                 Form.Controls.Add(oBar.Strip)
+                ' Without their glyphs the captions may need more than one row: the form grows by
+                ' the extra rows and its other controls move down.
+                Dim nExtra As Integer = oBar.Strip.GetPreferredSize(New Size(Form.ClientSize.Width, 0)).Height - 25
+                If nExtra > 0 AndAlso oBar.DockStyle = BarDockStyle.Top AndAlso TypeOf Form Is Form Then
+                    For Each c As Control In Form.Controls
+                        If c.Dock = DockStyle.None Then c.Top += nExtra
+                    Next
+                    DirectCast(Form, Form).ClientSize = New Size(Form.ClientSize.Width, Form.ClientSize.Height + nExtra)
+                End If
             Next
             Dim frm As Form = TryCast(Form, Form)
             If frm IsNot Nothing Then

@@ -63,6 +63,11 @@ Namespace SytaVan
 
         Protected Overrides Sub OnShown(ByVal e As EventArgs)
             MyBase.OnShown(e)
+            ' Without a window manager (Xvfb) a form is never activated: its first showing counts.
+            If Not bActivated Then
+                bActivated = True
+                RaiseEvent ActivatedFirst(Me, EventArgs.Empty)
+            End If
             Dim q As Queue(Of Action(Of Form)) = Nothing
             If Modal AndAlso ModalAnswers.TryGetValue(Name, q) AndAlso q.Count > 0 Then
                 Dim answer As Action(Of Form) = q.Dequeue()
@@ -112,14 +117,17 @@ Namespace SytaVan
         Public Sub GctlApplicaDefaultValue(Optional ByVal bOnlyEmpty As Boolean = False)
         End Sub
 
-        ''' <summary>Shows a control or toolbar item and sets it enabled as asked.</summary>
-        Public Sub GctlSetVisEnab(ByVal oCtrl As Object, ByVal bForceDisable As Boolean)
+        ''' <summary>
+        ''' Shows and enables a control or toolbar item (its callers pass True or False alike to
+        ''' bring it back); the host's per-user rules could keep it off, the stand-in has none.
+        ''' </summary>
+        Public Sub GctlSetVisEnab(ByVal oCtrl As Object, ByVal bFlag As Boolean)
             If TypeOf oCtrl Is Control Then
                 DirectCast(oCtrl, Control).Visible = True
-                DirectCast(oCtrl, Control).Enabled = Not bForceDisable
+                DirectCast(oCtrl, Control).Enabled = True
             ElseIf TypeOf oCtrl Is DevExpress.XtraBars.BarItem Then
                 DirectCast(oCtrl, DevExpress.XtraBars.BarItem).Visible = True
-                DirectCast(oCtrl, DevExpress.XtraBars.BarItem).Enabled = Not bForceDisable
+                DirectCast(oCtrl, DevExpress.XtraBars.BarItem).Enabled = True
             End If
         End Sub
 

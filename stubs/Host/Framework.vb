@@ -342,6 +342,10 @@ Namespace SytaVan
 
         Public Function OpenRecordset(ByVal strSQL As String, ByVal ParamArray values() As Object) As DataTable
             Dim dt As New DataTable
+            ' Loaded with the constraints off: the columns of an outer join may hold NULL even
+            ' where their own table has them NOT NULL.
+            Dim ds As New DataSet With {.EnforceConstraints = False}
+            ds.Tables.Add(dt)
             Using cmd As SqliteCommand = Command(strSQL, values)
                 Using rd As SqliteDataReader = cmd.ExecuteReader()
                     dt.Load(rd)
@@ -355,6 +359,7 @@ Namespace SytaVan
                 c.AutoIncrement = False
             Next
             dt.Constraints.Clear()
+            ds.Tables.Remove(dt)
             Return dt
         End Function
 

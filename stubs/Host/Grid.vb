@@ -70,6 +70,7 @@ Namespace SytaVan
     ''' <summary>The grid's view: its columns, the current row and the row commands.</summary>
     Public Class NTSGridView
         Inherits DevExpress.XtraGrid.Views.Base.BaseView
+        Implements ISupportInitialize
         Private _allowInsert As Boolean = True
         Private _allowUpdate As Boolean = True
         Private _allowDelete As Boolean = True
@@ -93,6 +94,11 @@ Namespace SytaVan
 
         ''' <summary>Raised when the current row changes to another row.</summary>
         Public Event NTSFocusedRowChanged(ByVal sender As Object, ByVal e As DevExpress.XtraGrid.Views.Base.FocusedRowChangedEventArgs)
+
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
 
         Public Sub NTSSetParam(ByVal oMenu As CLE__MENU, ByVal strCaption As String)
             Me.oMenu = oMenu
