@@ -226,6 +226,11 @@ Namespace SytaVan
             NTSCheckValue = strCheckValue
             NTSUnCheckValue = strUnCheckValue
         End Sub
+        ''' <summary>The check edit shows the caption of its Properties.</summary>
+        Protected Overrides Sub OnHandleCreated(ByVal e As EventArgs)
+            MyBase.OnHandleCreated(e)
+            If Text = "" Then Text = Properties.Caption
+        End Sub
     End Class
 
     ''' <summary>A drop-down list bound through DataSource, ValueMember and DisplayMember.</summary>

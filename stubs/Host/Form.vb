@@ -82,6 +82,12 @@ Namespace SytaVan
 
         Protected Overrides Sub OnKeyDown(ByVal e As KeyEventArgs)
             MyBase.OnKeyDown(e)
+            ' F1 opens the host's help, which is not part of this module: it is recorded and said.
+            If e.KeyCode = Keys.F1 AndAlso Not e.Handled AndAlso oMenu IsNot Nothing Then
+                e.Handled = True
+                oMenu.ChildrenRun.Add("GUIDA " & Name)
+                oApp.MsgBoxInfo("Guida del gestionale su '" & Text & "': non fa parte di questo modulo.")
+            End If
             If e.Handled Then e.SuppressKeyPress = True
         End Sub
 
