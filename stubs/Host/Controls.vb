@@ -226,10 +226,10 @@ Namespace SytaVan
             NTSCheckValue = strCheckValue
             NTSUnCheckValue = strUnCheckValue
         End Sub
-        ''' <summary>The check edit shows the caption of its Properties.</summary>
+        ''' <summary>The designer's Properties.Caption is the text shown beside the box.</summary>
         Protected Overrides Sub OnHandleCreated(ByVal e As EventArgs)
-            MyBase.OnHandleCreated(e)
             If Text = "" Then Text = Properties.Caption
+            MyBase.OnHandleCreated(e)
         End Sub
     End Class
 
