@@ -124,8 +124,8 @@ Namespace SytaVan
         End Sub
 
         ''' <summary>
-        ''' Shows and enables a control or toolbar item (its callers pass True or False alike to
-        ''' bring it back); the host's per-user rules could keep it off, the stand-in has none.
+        ''' Shows a control or toolbar item and enables it (the host's per-user rules, which could
+        ''' keep it disabled, are not in the stand-in; the callers pass True or False alike).
         ''' </summary>
         Public Sub GctlSetVisEnab(ByVal oCtrl As Object, ByVal bFlag As Boolean)
             If TypeOf oCtrl Is Control Then

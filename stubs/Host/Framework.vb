@@ -342,13 +342,23 @@ Namespace SytaVan
 
         Public Function OpenRecordset(ByVal strSQL As String, ByVal ParamArray values() As Object) As DataTable
             Dim dt As New DataTable
-            ' Loaded with the constraints off: the columns of an outer join may hold NULL even
-            ' where their own table has them NOT NULL.
-            Dim ds As New DataSet With {.EnforceConstraints = False}
-            ds.Tables.Add(dt)
             Using cmd As SqliteCommand = Command(strSQL, values)
                 Using rd As SqliteDataReader = cmd.ExecuteReader()
-                    dt.Load(rd)
+                    ' Every row of the query, also those sharing the key of the table they come from
+                    ' (DataTable.Load would merge them).
+                    For i As Integer = 0 To rd.FieldCount - 1
+                        Dim strNome As String = rd.GetName(i)
+                        While dt.Columns.Contains(strNome)
+                            strNome &= "1"
+                        End While
+                        dt.Columns.Add(strNome, rd.GetFieldType(i))
+                    Next
+                    While rd.Read()
+                        Dim oValori(rd.FieldCount - 1) As Object
+                        rd.GetValues(oValori)
+                        dt.Rows.Add(oValori)
+                    End While
+                    dt.AcceptChanges()
                 End Using
             End Using
             dt.PrimaryKey = Nothing
@@ -359,7 +369,6 @@ Namespace SytaVan
                 c.AutoIncrement = False
             Next
             dt.Constraints.Clear()
-            ds.Tables.Remove(dt)
             Return dt
         End Function
 
