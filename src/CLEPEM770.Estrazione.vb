@@ -119,7 +119,7 @@ Partial Public Class CLEPEM770
     Private Function NuovaRigaCURIGHE(ByVal nProgr As Integer, ByVal nRiga As Integer, ByVal nAnno As Integer,
                                       ByVal dtrDitta As DataRow, ByVal dtrPag As DataRow) As Dictionary(Of String, Object)
         Dim d As New Dictionary(Of String, Object)
-        Dim bDittaFisica As Boolean = NTSCStr(dtrDitta!tb_azpersfg) = "S"
+        Dim bDittaFisica As Boolean = NTSCStr(dtrDitta!tb_azpersfg) = "F"
         Dim strDenom As String = (NTSCStr(dtrDitta!tb_azrags1).Trim & " " & NTSCStr(dtrDitta!tb_azrags2).Trim).Trim
 
         d("codditt") = strDittaCorrente
@@ -147,7 +147,7 @@ Partial Public Class CLEPEM770
         'Percipiente: il fornitore
         d("cu_dconto") = NTSCInt(dtrPag!rt_conto)
         d("cu_dcodfisdip") = If(NTSCStr(dtrPag!an_codfis).Trim <> "", NTSCStr(dtrPag!an_codfis).Trim, NTSCStr(dtrPag!an_pariva).Trim)
-        If NTSCStr(dtrPag!an_persfg) = "S" Then
+        If NTSCStr(dtrPag!an_persfg) = "F" Then
             d("cu_dcognomedip") = NTSCStr(dtrPag!an_cognome)
             d("cu_dnomedip") = NTSCStr(dtrPag!an_nome)
         Else

@@ -8,9 +8,9 @@ Public Class MainTests
               " VALUES ('PROVA', 'DITTA PROVA SRL', '01234567897', '01234567897', 'VIA UNO 1', '20100', 'MILANO', 'MI', '021', 'ditta@prova.test', '620100')," &
               " ('ALTRA', 'ALTRA SRL', '', '', '', '', '', '', '', '', '')")
         h.Sql("INSERT INTO anagra (codditt, an_conto, an_descr1, an_persfg, an_cognome, an_nome, an_codfis, an_pariva, an_citta, an_prov, an_codcomu) VALUES" &
-              " ('PROVA', 1001, 'ROSSI MARIO', 'S', 'ROSSI', 'MARIO', 'RSSMRA70A01H501S', '', 'ROMA', 'RM', 'H501')," &
-              " ('PROVA', 1002, 'AGENZIA SRL', 'N', '', '', '', '12345678903', 'TORINO', 'TO', 'L219')," &
-              " ('PROVA', 1003, 'NESSUNO', 'N', '', '', '', '', '', '', '')")
+              " ('PROVA', 1001, 'ROSSI MARIO', 'F', 'ROSSI', 'MARIO', 'RSSMRA70A01H501S', '', 'ROMA', 'RM', 'H501')," &
+              " ('PROVA', 1002, 'AGENZIA SRL', 'G', '', '', '', '12345678903', 'TORINO', 'TO', 'L219')," &
+              " ('PROVA', 1003, 'NESSUNO', 'G', '', '', '', '', '', '', '')")
         h.Sql("INSERT INTO d7percip (codditt, pe_conto, pe_7tipo) VALUES ('PROVA', 1001, 1), ('PROVA', 1002, 2)")
         h.Sql("INSERT INTO tabcrit (codditt, tb_codcrit, tb_caus770) VALUES ('PROVA', 1, 'A'), ('PROVA', 2, 'Q'), ('PROVA', 3, '')")
         h.Sql("INSERT INTO pagcomp (codditt, rtp_progr, rt_conto, rt_codcrit, rtp_tipomov, rtp_7annoc, rtp_lordocorr, rtp_compens, rtp_nonsogg," &
