@@ -70,6 +70,26 @@ Namespace SytaVan
             If _view IsNot Nothing Then _view.LasciaNuovaRiga()
         End Sub
 
+        ''' <summary>A key typed on the new item row makes the row, as the first value entered does.</summary>
+        Protected Overrides Sub OnKeyPress(ByVal e As KeyPressEventArgs)
+            If _view IsNot Nothing AndAlso Not IsCurrentCellInEditMode AndAlso _view.NuovaRigaDaTasto(e.KeyChar) Then
+                e.Handled = True
+                Return
+            End If
+            MyBase.OnKeyPress(e)
+        End Sub
+
+        Protected Overrides Sub OnEnter(ByVal e As EventArgs)
+            If _view IsNot Nothing Then _view.PrendiFuoco()
+            MyBase.OnEnter(e)
+        End Sub
+
+        ''' <summary>A click on a row leaves the new item row.</summary>
+        Protected Overrides Sub OnCellMouseDown(ByVal e As DataGridViewCellMouseEventArgs)
+            If _view IsNot Nothing AndAlso e.RowIndex >= 0 Then _view.LasciaNuovaRiga()
+            MyBase.OnCellMouseDown(e)
+        End Sub
+
         Protected Overrides Sub OnCurrentCellChanged(ByVal e As EventArgs)
             MyBase.OnCurrentCellChanged(e)
             If _view IsNot Nothing Then _view.CheckFocusedRow()
@@ -216,6 +236,11 @@ Namespace SytaVan
         Public Sub Focus()
             If GridControl Is Nothing Then Return
             GridControl.Focus()
+            PrendiFuoco()
+        End Sub
+
+        ''' <summary>This view, and no other grid of the form, counts as focused.</summary>
+        Friend Sub PrendiFuoco()
             For Each v As NTSGridView In AllViews(GridControl.FindForm)
                 v.bFocusedByCode = v Is Me
             Next
@@ -315,8 +340,25 @@ Namespace SytaVan
             bs.EndEdit()
             Focus()
             bNewItemRow = True
+            If GridControl IsNot Nothing Then GridControl.CurrentCell = Nothing
             CheckFocusedRow()
         End Sub
+
+        ''' <summary>On the new item row, a typed character goes into the first editable text column and makes the row.</summary>
+        Friend Function NuovaRigaDaTasto(ByVal ch As Char) As Boolean
+            If Not bNewItemRow OrElse Char.IsControl(ch) OrElse GridControl Is Nothing Then Return False
+            Dim col As GridColumn = Columns.OrderBy(Function(x) If(x.VisibleIndex < 0, Integer.MaxValue, x.VisibleIndex)).FirstOrDefault(
+                Function(c) c.Visible AndAlso TypeOf c.GridCol Is DataGridViewTextBoxColumn AndAlso Not c.GridCol.ReadOnly)
+            If col Is Nothing Then Return False
+            SetFocusedRowCellValue(col, ch.ToString)
+            Dim nRow As Integer = FocusedRowHandle
+            If nRow < 0 OrElse nRow >= GridControl.Rows.Count Then Return True
+            GridControl.CurrentCell = GridControl.Rows(nRow).Cells(col.GridCol.Index)
+            GridControl.BeginEdit(False)
+            Dim tb As TextBox = TryCast(GridControl.EditingControl, TextBox)
+            If tb IsNot Nothing Then tb.SelectionStart = tb.TextLength
+            Return True
+        End Function
 
         ''' <summary>Enters a value into a column of the focused row; on the new item row this makes the row.</summary>
         Public Sub SetFocusedRowCellValue(ByVal col As GridColumn, ByVal value As Object)
