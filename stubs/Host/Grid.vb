@@ -340,15 +340,22 @@ Namespace SytaVan
             bs.EndEdit()
             Focus()
             bNewItemRow = True
+            colNuovaRiga = FocusedColumn
             If GridControl IsNot Nothing Then GridControl.CurrentCell = Nothing
             CheckFocusedRow()
         End Sub
 
-        ''' <summary>On the new item row, a typed character goes into the first editable text column and makes the row.</summary>
+        Private colNuovaRiga As GridColumn
+
+        ''' <summary>
+        ''' On the new item row, a typed character goes into the column focused before Nuovo, else the
+        ''' first editable text column, and makes the row.
+        ''' </summary>
         Friend Function NuovaRigaDaTasto(ByVal ch As Char) As Boolean
             If Not bNewItemRow OrElse Char.IsControl(ch) OrElse GridControl Is Nothing Then Return False
-            Dim col As GridColumn = Columns.OrderBy(Function(x) If(x.VisibleIndex < 0, Integer.MaxValue, x.VisibleIndex)).FirstOrDefault(
-                Function(c) c.Visible AndAlso TypeOf c.GridCol Is DataGridViewTextBoxColumn AndAlso Not c.GridCol.ReadOnly)
+            Dim bScrivibile As Func(Of GridColumn, Boolean) = Function(c) c IsNot Nothing AndAlso c.Visible AndAlso TypeOf c.GridCol Is DataGridViewTextBoxColumn AndAlso Not c.GridCol.ReadOnly
+            Dim col As GridColumn = If(bScrivibile(colNuovaRiga), colNuovaRiga,
+                Columns.OrderBy(Function(x) If(x.VisibleIndex < 0, Integer.MaxValue, x.VisibleIndex)).FirstOrDefault(bScrivibile))
             If col Is Nothing Then Return False
             SetFocusedRowCellValue(col, ch.ToString)
             Dim nRow As Integer = FocusedRowHandle
