@@ -233,6 +233,93 @@ Public Class RowsTests
         End Using
     End Sub
 
+    ''' <summary>A click on a cell's content, as the mouse gives it (a check box ticks).</summary>
+    Private Shared Sub ClickContenuto(ByVal g As NTSGrid, ByVal nRiga As Integer, ByVal strColonna As String)
+        g.CurrentCell = g.Rows(nRiga).Cells(strColonna)
+        GetType(DataGridView).GetMethod("OnCellContentClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(g, {New DataGridViewCellEventArgs(g.CurrentCell.ColumnIndex, nRiga)})
+    End Sub
+
+    <Fact>
+    Public Sub Grid_EditsSavedOnMovingBetweenRowsOfBothGrids()
+        Using h As New TestHost(True)
+            Certificazione(h)
+            Dim f As FRMPERIGH = Apri(h)
+            Dim g As NTSGrid = f.grPerc
+            g.CurrentCell = g.Rows(0).Cells("cu_dcognomedip")
+            g.BeginEdit(True)
+            g.EditingControl.Text = "ZZZ"
+            g.CurrentCell = g.Rows(1).Cells("cu_dcognomedip")
+            g.CurrentCell = g.Rows(0).Cells("cu_dcognomedip")
+            Assert.Equal(1, Righe(h, "cu_dprogr = 1 AND cu_dcognomedip = 'ZZZ'").Rows.Count)
+            Assert.Equal("cu_dcognomedip", g.CurrentCell.OwningColumn.Name)
+            ' Nuovo on the lower grid while its cell is being edited: a new row, saved on moving up.
+            f.grvRigh.Focus()
+            f.grRigh.CurrentCell = f.grRigh.Rows(0).Cells("cu_hcausale")
+            f.grRigh.BeginEdit(True)
+            Click(f.tlbNuovo)
+            Assert.Null(f.grvRigh.NTSGetCurrentDataRow())
+            f.grvRigh.SetFocusedRowCellValue(f.cu_hcausale, "M")
+            f.grvRigh.SetFocusedRowCellValue(f.cu_htotlordo, 250D)
+            f.grRigh.CurrentCell = f.grRigh.Rows(0).Cells("cu_hcausale")
+            Assert.Equal(250D, Righe(h, "cu_dprogr = 1 AND cu_riga = 2 AND cu_hcausale = 'M'").Rows(0)!cu_htotlordo)
+            Assert.Equal("A", Righe(h, "cu_dprogr = 1 AND cu_riga = 1").Rows(0)!cu_hcausale)
+            Assert.Empty(h.App.MessagesShown)
+            f.Close()
+            Assert.False(f.Visible)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Grid_CheckColumnsShowAndStoreTheirValues()
+        Using h As New TestHost(True)
+            Certificazione(h)
+            Dim f As FRMPERIGH = Apri(h)
+            Click(f.tlbSelAll)
+            Assert.All(f.grPerc.Rows.Cast(Of DataGridViewRow), Sub(r) Assert.Equal(True, r.Cells("xx_seleziona").FormattedValue))
+            Click(f.tlbDesAll)
+            ClickContenuto(f.grPerc, 1, "xx_seleziona")
+            FRM__CHIL.AnswerModal("FRMPEASSE", Sub(frm)
+                                                   Dim a As FRMPEASSE = frm
+                                                   a.edIdinviosost.Text = "1234567"
+                                                   a.cmdOk_Click(a, EventArgs.Empty)
+                                               End Sub)
+            Click(f.tlbAssegna)
+            Assert.Equal(2, Righe(h, "cu_didinviosost = '1234567'").Rows.Count)
+            Assert.Equal(2, Righe(h, "cu_dprogr = 2 AND cu_didinviosost = '1234567'").Rows.Count)
+            f.grvRigh.Focus()
+            ClickContenuto(f.grRigh, 0, "cu_hanticip")
+            Click(f.tlbSalva)
+            Assert.Equal("S", Righe(h, "cu_dprogr = 2 AND cu_riga = 1").Rows(0)!cu_hanticip)
+            f.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Grid_NewRowsFromAnyCurrentRow()
+        Using h As New TestHost(True)
+            Certificazione(h)
+            Dim f As FRMPERIGH = Apri(h)
+            ' Another payee from the second income row.
+            f.grPerc.CurrentCell = f.grPerc.Rows(1).Cells("cu_dcognomedip")
+            f.grRigh.CurrentCell = f.grRigh.Rows(1).Cells("cu_hcausale")
+            f.grPerc.CurrentCell = f.grPerc.Rows(2).Cells("cu_dcognomedip")
+            Assert.Equal("Q", f.grvRigh.NTSGetCurrentDataRow()!cu_hcausale)
+            ' The selected payees deleted from the last row, then an edit saved.
+            f.dsPerc.Tables("CURIGHE").Rows(1)!xx_seleziona = "S"
+            f.dsPerc.Tables("CURIGHE").Rows(2)!xx_seleziona = "S"
+            h.App.QueueAnswers(DialogResult.Yes)
+            Click(f.tlbCancella)
+            Assert.Equal(1, Righe(h, "1 = 1").Rows.Count)
+            Assert.Equal(1, f.dsRigh.Tables("CURIGHE").Rows.Count)
+            f.grvPerc.SetFocusedRowCellValue(f.cu_dcitnasc, "MILANO")
+            Click(f.tlbSalva)
+            Assert.Equal(1, Righe(h, "cu_dcitnasc = 'MILANO'").Rows.Count)
+            Assert.Equal(1, h.App.MessagesShown.Count)
+            f.Close()
+            Assert.False(f.Visible)
+        End Using
+    End Sub
+
     <Fact>
     Public Sub Assegna_ProtocolAndTypeOntoSelectedPayees()
         Using h As New TestHost(True)

@@ -55,19 +55,35 @@ Namespace SytaVan
             End Get
             Set(ByVal value As Object)
                 Dim bsOld As BindingSource = TryCast(MyBase.DataSource, BindingSource)
-                If bsOld IsNot Nothing Then RemoveHandler bsOld.PositionChanged, AddressOf SourcePositionChanged
+                Dim bs As BindingSource = TryCast(value, BindingSource)
+                If bsOld IsNot bs Then
+                    If bsOld IsNot Nothing Then RemoveHandler bsOld.PositionChanged, AddressOf SourcePositionChanged
+                    If bsOld IsNot Nothing Then RemoveHandler bsOld.CurrencyManager.ListChanged, AddressOf SourceListChanged
+                    If bs IsNot Nothing Then AddHandler bs.PositionChanged, AddressOf SourcePositionChanged
+                    ' Before the grid's own handler, which moves to the source's position.
+                    If bs IsNot Nothing Then AddHandler bs.CurrencyManager.ListChanged, AddressOf SourceListChanged
+                End If
                 If _view IsNot Nothing Then _view.BuildColumns()
                 MyBase.DataSource = value
-                Dim bs As BindingSource = TryCast(value, BindingSource)
-                If bs IsNot Nothing Then AddHandler bs.PositionChanged, AddressOf SourcePositionChanged
                 If _view IsNot Nothing Then _view.ApplyAllow()
                 If _view IsNot Nothing Then _view.CheckFocusedRow()
             End Set
         End Property
 
+        ''' <summary>
+        ''' A source given another list (BindingSource.DataSource) keeps its position under Mono even past
+        ''' the new list's end; it is brought onto the new list's last row before the grid moves there.
+        ''' </summary>
+        Private Sub SourceListChanged(ByVal sender As Object, ByVal e As ListChangedEventArgs)
+            Dim cm As CurrencyManager = DirectCast(sender, CurrencyManager)
+            If cm.Position >= cm.Count Then
+                GetType(CurrencyManager).GetField("listposition", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(cm, cm.Count - 1)
+            End If
+        End Sub
+
         ''' <summary>Another current row (set by code or by the user) leaves the new item row.</summary>
         Private Sub SourcePositionChanged(ByVal sender As Object, ByVal e As EventArgs)
-            If _view IsNot Nothing Then _view.LasciaNuovaRiga()
+            If _view IsNot Nothing Then _view.PosizioneCambiata(DirectCast(sender, BindingSource).Position)
         End Sub
 
         ''' <summary>A key typed on the new item row makes the row, as the first value entered does.</summary>
@@ -79,6 +95,13 @@ Namespace SytaVan
             MyBase.OnKeyPress(e)
         End Sub
 
+        ''' <summary>Escape closes the cell's editor; under Mono the keyboard stays with the closed editor, so the grid takes it back.</summary>
+        Protected Overrides Function ProcessDialogKey(ByVal keyData As Keys) As Boolean
+            Dim bInModifica As Boolean = IsCurrentCellInEditMode
+            ProcessDialogKey = MyBase.ProcessDialogKey(keyData)
+            If keyData = Keys.Escape AndAlso bInModifica Then Focus()
+        End Function
+
         Protected Overrides Sub OnEnter(ByVal e As EventArgs)
             If _view IsNot Nothing Then _view.PrendiFuoco()
             MyBase.OnEnter(e)
@@ -89,6 +112,25 @@ Namespace SytaVan
             If _view IsNot Nothing AndAlso e.RowIndex >= 0 Then _view.LasciaNuovaRiga()
             MyBase.OnCellMouseDown(e)
         End Sub
+
+        ''' <summary>While the grid moves its current cell: the focused-row event waits until the move is done.</summary>
+        Friend nSpostamento As Integer
+
+        Protected Overrides Function SetCurrentCellAddressCore(ByVal columnIndex As Integer, ByVal rowIndex As Integer, ByVal setAnchorCellAddress As Boolean,
+                                                               ByVal validateCurrentCell As Boolean, ByVal throughMouseClick As Boolean) As Boolean
+            nSpostamento += 1
+            Try
+                Return MyBase.SetCurrentCellAddressCore(columnIndex, rowIndex, setAnchorCellAddress, validateCurrentCell, throughMouseClick)
+            Finally
+                nSpostamento -= 1
+                If nSpostamento = 0 AndAlso _view IsNot Nothing Then
+                    _view.CheckFocusedRow()
+                    ' A save on the focused-row event resets the rows, which brings Mono's current cell to the first column.
+                    If CurrentCell IsNot Nothing AndAlso CurrentCell.RowIndex = rowIndex AndAlso columnIndex >= 0 AndAlso columnIndex < ColumnCount AndAlso
+                       CurrentCell.ColumnIndex <> columnIndex Then CurrentCell = Rows(rowIndex).Cells(columnIndex)
+                End If
+            End Try
+        End Function
 
         Protected Overrides Sub OnCurrentCellChanged(ByVal e As EventArgs)
             MyBase.OnCurrentCellChanged(e)
@@ -199,7 +241,7 @@ Namespace SytaVan
                 Dim nc As NTSGridColumn = TryCast(c, NTSGridColumn)
                 Dim gc As DataGridViewColumn
                 If nc IsNot Nothing AndAlso nc.CheckValue IsNot Nothing Then
-                    gc = New DataGridViewCheckBoxColumn With {.TrueValue = nc.CheckValue, .FalseValue = nc.UnCheckValue}
+                    gc = New DataGridViewCheckBoxColumn With {.CellTemplate = New NTSCheckCell With {.TrueValue = nc.CheckValue, .FalseValue = nc.UnCheckValue}}
                 ElseIf nc IsNot Nothing AndAlso nc.ComboSource IsNot Nothing Then
                     gc = New DataGridViewComboBoxColumn With {.DataSource = nc.ComboSource, .ValueMember = nc.ComboValue, .DisplayMember = nc.ComboDisplay, .DisplayStyle = DataGridViewComboBoxDisplayStyle.Nothing}
                 Else
@@ -287,6 +329,13 @@ Namespace SytaVan
             End Get
         End Property
 
+        ''' <summary>The source's row is set again: the new item row stays while it is the row Nuovo left.</summary>
+        Friend Sub PosizioneCambiata(ByVal nPosizione As Integer)
+            If bNewItemRow AndAlso nPosizione = nPosizioneNuovo Then Return
+            LasciaNuovaRiga()
+        End Sub
+        Private nPosizioneNuovo As Integer
+
         Friend Sub LasciaNuovaRiga()
             If bSospeso Then Return
             bNewItemRow = False
@@ -294,7 +343,7 @@ Namespace SytaVan
         End Sub
 
         Friend Sub CheckFocusedRow()
-            If bSospeso Then Return
+            If bSospeso OrElse (GridControl IsNot Nothing AndAlso GridControl.nSpostamento > 0) Then Return
             Dim nNew As Integer = FocusedRowHandle
             If nNew = nFocusedRow Then Return
             Dim nPrev As Integer = nFocusedRow
@@ -337,12 +386,15 @@ Namespace SytaVan
             If Not (_allowInsert AndAlso _enabled) Then Return
             Dim bs As BindingSource = Source()
             If bs Is Nothing Then Return
+            GridControl.EndEdit()
             bs.EndEdit()
             Focus()
+            nPosizioneNuovo = bs.Position
             bNewItemRow = True
             colNuovaRiga = FocusedColumn
-            If GridControl IsNot Nothing Then GridControl.CurrentCell = Nothing
+            ' First the event, whose save may reset the rows and so bring back a current cell.
             CheckFocusedRow()
+            GridControl.CurrentCell = Nothing
         End Sub
 
         Private colNuovaRiga As GridColumn
@@ -431,6 +483,34 @@ Namespace SytaVan
         Public Sub NTSRipristinaRigaCorrenteAfter()
             If GridControl IsNot Nothing Then GridControl.Refresh()
             CheckFocusedRow()
+        End Sub
+    End Class
+
+    ''' <summary>
+    ''' The cell of a check column: ticked exactly when it holds the column's check value (TrueValue),
+    ''' storing the column's two values, each tick committed at once. Mono's own check box cell
+    ''' reads and writes only Boolean values.
+    ''' </summary>
+    Public Class NTSCheckCell
+        Inherits DataGridViewCheckBoxCell
+
+        Protected Overrides Function GetValue(ByVal rowIndex As Integer) As Object
+            Return Convert.ToString(MyBase.GetValue(rowIndex)) = Convert.ToString(TrueValue)
+        End Function
+
+        Public Overrides Function ParseFormattedValue(ByVal formattedValue As Object, ByVal cellStyle As DataGridViewCellStyle,
+                                                      ByVal formattedValueTypeConverter As TypeConverter, ByVal valueTypeConverter As TypeConverter) As Object
+            Return If(CBool(formattedValue), TrueValue, FalseValue)
+        End Function
+
+        Protected Overrides Sub OnContentClick(ByVal e As DataGridViewCellEventArgs)
+            MyBase.OnContentClick(e)
+            If IsInEditMode Then DataGridView.CommitEdit(DataGridViewDataErrorContexts.Commit)
+        End Sub
+
+        Protected Overrides Sub OnKeyUp(ByVal e As KeyEventArgs, ByVal rowIndex As Integer)
+            MyBase.OnKeyUp(e, rowIndex)
+            If IsInEditMode Then DataGridView.CommitEdit(DataGridViewDataErrorContexts.Commit)
         End Sub
     End Class
 
