@@ -166,6 +166,9 @@ Partial Public Class CLEPEM770
         d("cu_dcodcomu15") = NTSCStr(dtrPag!an_codcomu)
         d("cu_dcodfisest") = NTSCStr(dtrPag!an_codfisest)
         d("cu_dcodstatest") = NTSCInt(dtrPag!an_stato)
+        ' One character each in the D record: ordinary send, flag not set.
+        d("cu_dtiposost") = " "
+        d("cu_dflag") = "0"
         'Riga di reddito: la causale e gli importi
         d("cu_hcausale") = NTSCStr(dtrPag!tb_caus770)
         For i As Integer = 0 To aImportiCURIGHE.GetUpperBound(0)

@@ -18,6 +18,8 @@ Partial Public Class CLEPEM770
         Dim dt As DataTable = oCldM770.LeggiPercipienti(strDitta, lIDElab)
         ImpostaValoriDefault(dt)
         dt.Columns("xx_seleziona").DefaultValue = "N"
+        dt.Columns("cu_dtiposost").DefaultValue = " "
+        dt.Columns("cu_dflag").DefaultValue = "0"
         AddHandler dt.ColumnChanged, AddressOf PercColumnChanged
         SostituisciTabella(ds, dt)
         dsPercShared = ds

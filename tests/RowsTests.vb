@@ -83,6 +83,7 @@ Public Class RowsTests
             Assert.Equal(1L, dt.Rows(0)!cu_riga)
             Assert.Equal("NERI", dt.Rows(0)!cu_dcognomedip)
             Assert.Equal(2015L, dt.Rows(0)!cu_anno)
+            Assert.Equal({" ", "0"}, {dt.Rows(0)!cu_dtiposost, dt.Rows(0)!cu_dflag})
             Assert.Equal("01234567897", dt.Rows(0)!cu_bcodfis)
             Assert.Equal(0D, dt.Rows(0)!cu_htotlordo)
             Assert.Equal(1, f.dsRigh.Tables("CURIGHE").Rows.Count)
@@ -346,6 +347,7 @@ Public Class RowsTests
             Assert.Equal("R", dt.Rows(0)!cu_hcausale)
             Assert.Equal(1000D, dt.Rows(0)!cu_himpon)
             Assert.Equal("NERI", dt.Rows(0)!cu_dcognomedip)
+            Assert.Equal({" ", "0"}, {dt.Rows(0)!cu_dtiposost, dt.Rows(0)!cu_dflag})
             Assert.Equal(5, Righe(h, "1 = 1").Rows.Count)
             Assert.Equal(4, f.dsPerc.Tables("CURIGHE").Rows.Count)
             ' Rejections: unknown supplier, bad causale, type A without the causale, length; the

@@ -163,6 +163,24 @@ Public Class TelematicoTests
     End Sub
 
     <Fact>
+    Public Sub FreshExtraction_DRecordsTypeFlagThenCodedFieldsAt90()
+        For Each nAnno As Integer In {2014, 2015}
+            Using h As New TestHost(True)
+                Assert.True(h.NewEntity().EstrazioneDatiCertificazioneUnica(nAnno, False, False))
+                Dim frm As FRMPEM770 = Nothing
+                Dim righe = Genera(h, nAnno, Sub(d) d.ckInviaEmail.Checked = False, frm, New List(Of String))
+                Dim righeD = righe.Where(Function(r) r.StartsWith("D")).ToArray
+                Assert.NotEmpty(righeD)
+                ' Field 9 (type, ordinary: blank) at 84, field 11 (flag) at 89, then DA001001 with the tax code of field 2
+                For Each r As String In righeD
+                    Assert.Equal(" " & Space(4) & "0" & "DA001001" & Campo(r, 2, 17), Campo(r, 84, 113))
+                Next
+                frm.Close()
+            End Using
+        Next
+    End Sub
+
+    <Fact>
     Public Sub Email_RefusedWithTheReason()
         Using h As New TestHost(True)
             Dim frm As New FRMPEM770
