@@ -4,6 +4,9 @@ Public Class FRMPECAPE
     Public oCallParams As CLE__CLDP
     Public oCleM770 As CLEPEM770
 
+    Public Sub New()
+    End Sub
+
     Function Init(ByRef Menu As CLE__MENU, ByRef Param As CLE__CLDP,
                   Optional ByVal Ditta As String = "",
                   Optional ByRef SharedControls As CLE__EVNT = Nothing) As Boolean

@@ -81,6 +81,19 @@ Public Class PickerTests
     End Sub
 
     <Fact>
+    Public Sub Cape_ConfirmsTheOptionShown()
+        Using h As New TestHost
+            Dim cle = h.NewEntity()
+            cle.strCapeCodice = "O"
+            Pick(h, cle, New FRMPECAPE, Sub(f As FRMPECAPE)
+                                           CType(f.Controls.Find("opP", True)(0), RadioButton).Checked = True
+                                           Enter(f)
+                                       End Sub)
+            Assert.Equal("P", cle.strCapeCodice)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Coep_RestoresChoosesAndCancels()
         Using h As New TestHost
             Dim cle = h.NewEntity()
