@@ -64,6 +64,19 @@ Public Class PickerTests
     End Sub
 
     <Fact>
+    Public Sub Caus_OptionsOfBothTabsAreOneChoice()
+        Using h As New TestHost
+            Dim cle = h.NewEntity()
+            cle.strCausCausale = "V1"
+            Pick(h, cle, New FRMPECAUS With {.nAnno770 = 2015}, Sub(f As FRMPECAUS)
+                                                                  f.opC.Checked = True
+                                                                  Enter(f)
+                                                              End Sub)
+            Assert.Equal("C", cle.strCausCausale)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Cape_RestoresChoosesAndCancels()
         Using h As New TestHost
             Dim cle = h.NewEntity()

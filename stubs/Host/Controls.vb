@@ -214,6 +214,27 @@ Namespace SytaVan
             MyBase.OnHandleCreated(e)
             If Text = "" Then Text = Properties.Caption
         End Sub
+        ''' <summary>
+        ''' The options of one frame (the group box around them) exclude each other; the options outside
+        ''' any frame are one choice on the whole form, across its panels and tab pages.
+        ''' </summary>
+        Protected Overrides Sub OnCheckedChanged(ByVal e As EventArgs)
+            If Checked Then Uncheck(Group(Me))
+            MyBase.OnCheckedChanged(e)
+        End Sub
+        Private Shared Function Group(ByVal c As Control) As Control
+            Do While c.Parent IsNot Nothing
+                c = c.Parent
+                If TypeOf c Is GroupBox Then Exit Do
+            Loop
+            Return c
+        End Function
+        Private Sub Uncheck(ByVal c As Control)
+            For Each o As Control In c.Controls
+                If TypeOf o Is NTSRadioButton AndAlso o IsNot Me AndAlso Group(o) Is Group(Me) Then CType(o, NTSRadioButton).Checked = False
+                Uncheck(o)
+            Next
+        End Sub
     End Class
 
     Public Class NTSCheckBox
