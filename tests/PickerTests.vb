@@ -64,6 +64,19 @@ Public Class PickerTests
     End Sub
 
     <Fact>
+    Public Sub Caus_OptionsOfBothTabsAreOneChoice()
+        Using h As New TestHost
+            Dim cle = h.NewEntity()
+            cle.strCausCausale = "V1"
+            Pick(h, cle, New FRMPECAUS With {.nAnno770 = 2015}, Sub(f As FRMPECAUS)
+                                                                  f.opC.Checked = True
+                                                                  Enter(f)
+                                                              End Sub)
+            Assert.Equal("C", cle.strCausCausale)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Cape_RestoresChoosesAndCancels()
         Using h As New TestHost
             Dim cle = h.NewEntity()
@@ -77,6 +90,19 @@ Public Class PickerTests
             Assert.False(cle.bCapeAnnullato)
             Pick(h, cle, New FRMPECAPE, Sub(f As FRMPECAPE) f.cmdAnnulla_Click(f, EventArgs.Empty))
             Assert.True(cle.bCapeAnnullato)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Cape_ConfirmsTheOptionShown()
+        Using h As New TestHost
+            Dim cle = h.NewEntity()
+            cle.strCapeCodice = "O"
+            Pick(h, cle, New FRMPECAPE, Sub(f As FRMPECAPE)
+                                           CType(f.Controls.Find("opP", True)(0), RadioButton).Checked = True
+                                           Enter(f)
+                                       End Sub)
+            Assert.Equal("P", cle.strCapeCodice)
         End Using
     End Sub
 
