@@ -456,6 +456,7 @@ Public Class RowsTests
             Dim f As FRMPERIGH = Apri(h)
             f.grvRigh.Focus()
             f.grvRigh.FocusedColumn = f.cu_hcausale
+            f.grRigh.BeginEdit(True)
             FRM__CHIL.AnswerModal("FRMPECAUS", Sub(frm)
                                                    DirectCast(frm, FRMPECAUS).opB.Checked = True
                                                    DirectCast(frm, FRMPECAUS).cmdOk_Click(frm, EventArgs.Empty)

@@ -95,6 +95,16 @@ Namespace SytaVan
             MyBase.OnKeyPress(e)
         End Sub
 
+        ''' <summary>
+        ''' Under Mono the grid keeps every key its cell's editor takes from the form's key preview: a
+        ''' function key (F2 Nuovo, F5 Zoom ...) ends the edit and goes on to the form, as on Windows.
+        ''' </summary>
+        Protected Overrides Function ProcessKeyPreview(ByRef m As Message) As Boolean
+            Dim k As Keys = CType(m.WParam.ToInt32, Keys)
+            If m.Msg = &H100 AndAlso k >= Keys.F1 AndAlso k <= Keys.F24 AndAlso IsCurrentCellInEditMode Then EndEdit()
+            Return MyBase.ProcessKeyPreview(m)
+        End Function
+
         ''' <summary>Escape closes the cell's editor; under Mono the keyboard stays with the closed editor, so the grid takes it back.</summary>
         Protected Overrides Function ProcessDialogKey(ByVal keyData As Keys) As Boolean
             Dim bInModifica As Boolean = IsCurrentCellInEditMode
@@ -440,6 +450,7 @@ Namespace SytaVan
             Else
                 Dim dr As DataRow = NTSGetCurrentDataRow()
                 If dr Is Nothing Then Return
+                GridControl.EndEdit()
                 bs.EndEdit()
                 dr(col.FieldName) = value
             End If
