@@ -219,7 +219,7 @@ Namespace SytaVan
         ''' any frame are one choice on the whole form, across its panels and tab pages.
         ''' </summary>
         Protected Overrides Sub OnCheckedChanged(ByVal e As EventArgs)
-            If Checked Then Uncheck(Group(Me))
+            If Checked Then Uncheck(Group(Me), Group(Me))
             MyBase.OnCheckedChanged(e)
         End Sub
         Private Shared Function Group(ByVal c As Control) As Control
@@ -229,10 +229,10 @@ Namespace SytaVan
             Loop
             Return c
         End Function
-        Private Sub Uncheck(ByVal c As Control)
+        Private Sub Uncheck(ByVal c As Control, ByVal oGroup As Control)
             For Each o As Control In c.Controls
-                If TypeOf o Is NTSRadioButton AndAlso o IsNot Me AndAlso Group(o) Is Group(Me) Then CType(o, NTSRadioButton).Checked = False
-                Uncheck(o)
+                If TypeOf o Is NTSRadioButton AndAlso o IsNot Me AndAlso Group(o) Is oGroup Then CType(o, NTSRadioButton).Checked = False
+                Uncheck(o, oGroup)
             Next
         End Sub
     End Class
