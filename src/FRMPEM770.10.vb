@@ -107,8 +107,7 @@ Partial Public Class FRMPEM770
     End Sub
 
     Public Sub ApriDatiCertificazioneUnica()
-        Dim fmPerIrgh As FRMPERIGH
-        fmPerIrgh = NTSNewFormModal("FRMPERIGH")
+        Dim fmPerIrgh As FRMPERIGH = Nothing
         Try
             ValidaLastControl()
             oCleM770.bDatiGenera = False

@@ -523,6 +523,8 @@ Partial Public Class FRMPEM770
             ' Both the year and the ID are passed, and the ID decides whether the whole year or a
             ' single certification is deleted.
             If Not oCleM770.CancellazioneCURIGHEPerAnno(NTSCInt(edAnnopag.Text), NTSCInt(edIdelab.Text)) Then
+               lbInfo.Text = ""
+               Cursor = Cursors.Default
                Exit Sub
             Else
                lbInfo.Text = ""

@@ -159,6 +159,7 @@ Partial Public Class FRMPEM770
             ' hold in bytes too.
             lw1 = New StreamWriter(strPath, False, System.Text.Encoding.Default)
         Catch ex As Exception
+            lw1 = Nothing
             Dim strMsgErr As String = GestError(ex, Me, "", oApp.InfoError, oApp.ErrorLogFile, True)
         End Try
     End Sub
@@ -229,6 +230,7 @@ Partial Public Class FRMPEM770
             Refresh()
             '
             ApriFile(oCleM770.strNomeFileCU)
+            If lw1 Is Nothing Then Exit Sub
             '
             lbInfo.Text = oApp.Tr(Me, 130679494629705656, "Selezione dati per generazione file telematico in corso...")
             ' This is repainted again so the selection message shows while the data query runs.
@@ -238,6 +240,8 @@ Partial Public Class FRMPEM770
             If Not oCleM770.RitornaCURIGHE_Raggr(NTSCInt(edIdelab.Text), bTiposostA, bTiposostS, dttCURIGHE_Raggr) Then
                 Cursor = Cursors.Default
                 oApp.MsgBoxInfo(oApp.Tr(Me, 130676844395022972, "Attenzione!" & vbCrLf & "Non risultano dati estratti." & vbCrLf & "Procedere con l'estrazione dei dati e riprovare."))
+                ChiudiFile()
+                File.Delete(oCleM770.strNomeFileCU)
                 Exit Sub
             End If
             '

@@ -3,10 +3,9 @@ Partial Public Class FRMPEM770
     Inherits FRM__CHIL
     ''' <summary>
     ''' Builds record B, the header line of the file, from the first row of dttCURIGHE_Raggr and
-    ''' leaves it in strRiga for ScriviRigaInFile. The fixed-width fields add up to 1895 characters.
-    ''' cu_bfirma, cu_bimpinter (or "0") and cu_bfirmaimp are appended as stored, with no padding.
-    ''' With one character each the line is 1898 long, and any other length shifts every later
-    ''' field, including the closing "A".
+    ''' leaves it in strRiga for ScriviRigaInFile. The fixed-width fields add up to 1898 characters;
+    ''' cu_bfirma, cu_bimpinter (or "0") and cu_bfirmaimp take one character each, "0" when blank,
+    ''' since any other length shifts every later field, including the closing "A".
     ''' </summary>
     Public Overridable Sub ScriviRigaB_2015()
         '-------------------------------------------------------------------
@@ -154,7 +153,7 @@ Partial Public Class FRMPEM770
             'Segno 
             strRiga = strRiga & "".PadLeft(1, "0")
             'Modalit? di firma della comunicazione 
-            strRiga = strRiga & CLN__STD.NTSCStr(dtrT("cu_bfirma"))
+            strRiga = strRiga & Strings.Right("0" & CLN__STD.NTSCStr(dtrT("cu_bfirma")).Trim, 1)
             'Codice fiscale della societ? diversa da quella che effettua la trasmissione partecipante all?adempimento in forma aggregata 
             If CLN__STD.NTSCStr(dtrT("cu_bcodfisinter")).Trim <> "" Then
                 ' This tax code also decides the interest amount field that follows: when it is
@@ -165,7 +164,7 @@ Partial Public Class FRMPEM770
                 strRiga = strRiga & "".PadLeft(16)
             End If
             'Importo degli interessi partecipati 
-            strRiga = strRiga & IIf(CLN__STD.NTSCStr(dtrT("cu_bcodfisinter")).Trim <> "", CLN__STD.NTSCStr(dtrT("cu_bimpinter")), "0").ToString()
+            strRiga = strRiga & Strings.Right("0" & IIf(CLN__STD.NTSCStr(dtrT("cu_bcodfisinter")).Trim <> "", CLN__STD.NTSCStr(dtrT("cu_bimpinter")), "0").ToString().Trim, 1)
             'Data di assunzione dell'impegno alla trasmissione. 
             If CLN__STD.NTSCStr(dtrT("cu_bdatimp")).Trim <> "" Then
                 ' Day and month are zero-filled to two digits and the year is written as is,
@@ -179,7 +178,7 @@ Partial Public Class FRMPEM770
             End If
             '-------------------------------------------
             'Modalit? di firma della societ? diversa da quella che effettua la trasmissione partecipante all?adempimento in forma aggregata 
-            strRiga = strRiga & CLN__STD.NTSCStr(dtrT("cu_bfirmaimp"))
+            strRiga = strRiga & Strings.Right("0" & CLN__STD.NTSCStr(dtrT("cu_bfirmaimp")).Trim, 1)
             'Filler ? campo a vuoto poich? non utilizzato 
             strRiga = strRiga & "".PadLeft(1)
             'Ulteriori informazioni 
@@ -364,7 +363,7 @@ Partial Public Class FRMPEM770
             'Segno 
             strRiga = strRiga & "".PadLeft(1, "0")
             'Modalit? di firma della comunicazione 
-            strRiga = strRiga & CLN__STD.NTSCStr(dtrT("cu_bfirma"))
+            strRiga = strRiga & Strings.Right("0" & CLN__STD.NTSCStr(dtrT("cu_bfirma")).Trim, 1)
             'Codice fiscale della societ? diversa da quella che effettua la trasmissione partecipante all?adempimento in forma aggregata 
             If CLN__STD.NTSCStr(dtrT("cu_bcodfisinter")).Trim <> "" Then
                 strRiga = strRiga & Strings.Left(CLN__STD.NTSCStr(dtrT("cu_bcodfisinter")).Trim & "".PadLeft(16), 16)
@@ -372,7 +371,7 @@ Partial Public Class FRMPEM770
                 strRiga = strRiga & "".PadLeft(16)
             End If
             'Importo degli interessi partecipati 
-            strRiga = strRiga & IIf(CLN__STD.NTSCStr(dtrT("cu_bcodfisinter")).Trim <> "", CLN__STD.NTSCStr(dtrT("cu_bimpinter")), "0").ToString()
+            strRiga = strRiga & Strings.Right("0" & IIf(CLN__STD.NTSCStr(dtrT("cu_bcodfisinter")).Trim <> "", CLN__STD.NTSCStr(dtrT("cu_bimpinter")), "0").ToString().Trim, 1)
             'Data di assunzione dell'impegno alla trasmissione. 
             If CLN__STD.NTSCStr(dtrT("cu_bdatimp")).Trim <> "" Then
                 strRiga = strRiga & Strings.Right("0" & NTSCDate(dtrT("cu_bdatimp")).Day, 2) & Strings.Right("0" & NTSCDate(dtrT("cu_bdatimp")).Month, 2) & NTSCDate(dtrT("cu_bdatimp")).Year.ToString()
@@ -381,7 +380,7 @@ Partial Public Class FRMPEM770
             End If
             '-------------------------------------------
             'Modalit? di firma della societ? diversa da quella che effettua la trasmissione partecipante all?adempimento in forma aggregata 
-            strRiga = strRiga & CLN__STD.NTSCStr(dtrT("cu_bfirmaimp"))
+            strRiga = strRiga & Strings.Right("0" & CLN__STD.NTSCStr(dtrT("cu_bfirmaimp")).Trim, 1)
             'Filler ? campo a vuoto poich? non utilizzato 
             strRiga = strRiga & "".PadLeft(1)
             'Ulteriori informazioni 

@@ -36,6 +36,7 @@ Partial Public Class FRMPERIGH
 
             If ApriPerc() = False Then
                 Me.Close()
+                Exit Sub
             End If
 
             edIdelab.Text = oCleM770.lSeceIDElab.ToString

@@ -173,8 +173,9 @@ Partial Public Class FRMPESECE
 
     Try
 
-      ' Empty or blank text is left alone, so it never turns into a lone "*" or "**".
-      If edDescriz.Text.Trim = "" Then Return
+      ' Empty or blank text is left alone, so it never turns into a lone "*" or "**"; turning the
+      ' mode off adds nothing.
+      If edDescriz.Text.Trim = "" Or Not ckOttimistico.Checked Then Return
 
 
       If Not Strings.Left(edDescriz.Text, 1) = "*" Then edDescriz.Text = "*" & edDescriz.Text
@@ -241,9 +242,9 @@ Partial Public Class FRMPESECE
 
       ValidaLastControl()
 
-      ' Zero means any year and passes. Only a nonzero year below 1900 is rejected, and only while
-      ' the period box is checked.
-      If ckAnno.Checked And NTSCInt(edAnno.Text) <> 0 And NTSCInt(edAnno.Text) < 1900 Then
+      ' Zero means any year and passes. Only a nonzero year below 1900 or above 2099 is rejected,
+      ' and only while the period box is checked.
+      If ckAnno.Checked And NTSCInt(edAnno.Text) <> 0 And (NTSCInt(edAnno.Text) < 1900 Or NTSCInt(edAnno.Text) > 2099) Then
         oApp.MsgBoxInfo(oApp.Tr(Me, 127791222142187500, "Attenzione!" & vbCrLf & "L'anno, se indicato, deve essere compreso fra 1900 e 2099."))
         edAnno.Focus()
         Return

@@ -581,10 +581,10 @@ Partial Public Class FRMPERIGH
                                         .Item("cu_dcodfisest") = strPS_CodiceFiscaleEstero
                                     End If
                                     If strPs_IndirizzoEstero <> "" Then
-                                        .Item("cu_dcitest") = strPs_IndirizzoEstero
+                                        .Item("cu_dindirest") = strPs_IndirizzoEstero
                                     End If
                                     If strPS_CittaEstero <> "" Then
-                                        .Item("cu_dindirest") = strPS_CittaEstero
+                                        .Item("cu_dcitest") = strPS_CittaEstero
                                     End If
                                     If strPS_CodiceStatoEstero <> 0 Then
                                         .Item("cu_dcodstatest") = strPS_CodiceStatoEstero
@@ -727,10 +727,10 @@ Partial Public Class FRMPERIGH
                                 .Item("cu_dcodfisest") = strPS_CodiceFiscaleEstero
                             End If
                             If strPs_IndirizzoEstero <> "" Then
-                                .Item("cu_dcitest") = strPs_IndirizzoEstero
+                                .Item("cu_dindirest") = strPs_IndirizzoEstero
                             End If
                             If strPS_CittaEstero <> "" Then
-                                .Item("cu_dindirest") = strPS_CittaEstero
+                                .Item("cu_dcitest") = strPS_CittaEstero
                             End If
                             If strPS_CodiceStatoEstero <> 0 Then
                                 .Item("cu_dcodstatest") = strPS_CodiceStatoEstero

@@ -118,8 +118,10 @@ Public Class DataTests
             f.edDescriz.Text = "CU"
             f.ckOttimistico.Checked = True
             Assert.Equal("*CU*", f.edDescriz.Text)
-            f.ckOttimistico.Checked = False
+            ' Turned off, it adds none.
             f.edDescriz.Text = "CU 2014 ROSSI"
+            f.ckOttimistico.Checked = False
+            Assert.Equal("CU 2014 ROSSI", f.edDescriz.Text)
             f.cmdRicerca_Click(f.cmdRicerca, EventArgs.Empty)
             Assert.Equal(1, f.grvSece.RowCount)
             f.ckOttimistico.Checked = True

@@ -398,7 +398,7 @@ Public Class RowsTests
     Private Shared Function Record(ByVal strTipo As String, ByVal strCodFis As String, ByVal strSesso As String, ByVal strCausale As String,
                                    ByVal strLordo As String) As String
         Dim s As String = strTipo & strCodFis.PadRight(16) & "".PadRight(11 + 50) & "".PadRight(100) & strSesso & "01/02/1975" & "".PadRight(54) & "0" &
-                          "".PadRight(57 + 57 + 16 + 25 + 200 + 4) & "N" &
+                          "".PadRight(57 + 57 + 16 + 25) & "RUE DE LA PAIX 1".PadRight(100) & "PARIGI".PadRight(100) & "".PadRight(4) & "N" &
                           strCausale.PadRight(2) & "2015" & "N" & strLordo.PadRight(20) & "".PadRight(20) & "0"
         For i As Integer = 1 To 17
             s &= If(i = 2, strLordo, "").PadRight(20)
@@ -435,6 +435,10 @@ Public Class RowsTests
             Assert.Equal(1000D, dt.Rows(0)!cu_himpon)
             Assert.Equal("NERI", dt.Rows(0)!cu_dcognomedip)
             Assert.Equal({" ", "0"}, {dt.Rows(0)!cu_dtiposost, dt.Rows(0)!cu_dflag})
+            ' The foreign address and city, into their own columns for the new and the existing payee
+            For Each r As DataRow In {dt.Rows(0), Righe(h, "cu_dprogr = 1").Rows(0)}
+                Assert.Equal({"RUE DE LA PAIX 1", "PARIGI"}, {r!cu_dindirest, r!cu_dcitest})
+            Next
             Assert.Equal(5, Righe(h, "1 = 1").Rows.Count)
             Assert.Equal(4, f.dsPerc.Tables("CURIGHE").Rows.Count)
             ' Rejections: unknown supplier, bad causale, type A without the causale, length; the

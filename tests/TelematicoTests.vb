@@ -155,6 +155,12 @@ Public Class TelematicoTests
             Assert.Equal("AU001002" & "2015".PadLeft(16) & "AU001004" & "1000,50".PadLeft(16), Campo(righe(3), 114, 161))
             Assert.Contains("AU001009" & "200,10".PadLeft(16) & "AU001133" & "300,25".PadLeft(16), righe(3))
             Assert.DoesNotContain("AU001133", righe(4))
+            ' A certification with no rows: the file opened for it is closed and removed.
+            frm.edIdelab.Text = "9"
+            frm.oCleM770.bDatiGenera = True
+            frm.GeneraFileTelematico(False)
+            Assert.Contains("Non risultano dati estratti", h.App.MessagesShown.Last)
+            Assert.Null(frm.lw1.BaseStream)
             Assert.Equal({"PROVA_1_2015.cur"}, Directory.GetFiles(Path.Combine(h.Dir, "out")).Select(Function(f) Path.GetFileName(f)))
             Assert.Empty(eventi)
             Assert.Empty(h.Menu.ReportLog)
