@@ -1,6 +1,4 @@
 Imports System.Windows.Forms
-Imports BaseEnte.DatiEnte
-Imports BaseRout.Funzioni
 Imports System
 Imports DevExpress.Utils.Drawing
 Imports DevExpress.XtraEditors.Drawing

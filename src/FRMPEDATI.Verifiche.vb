@@ -5,7 +5,7 @@ Imports DevExpress.XtraEditors
 Imports SytaVan.CLN__STD
 Imports SytaVan.CLS__STD
 Imports SytaVan.CLE__CLN
-Imports SytaVan.CLN_SQL
+Imports SytaVan.CLN__SQL
 
 
 Partial Public Class FRMPEDATI

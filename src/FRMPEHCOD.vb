@@ -2,7 +2,7 @@ Imports SytaVan.CLN__STD
 Imports SytaVan.CLN__LIB
 Imports System.Windows.Forms
 Imports System.Windows.Forms.Keys
-Imports DevExpress.XtraToolbar
+Imports DevExpress.XtraBars
 Imports DevExpress.XtraEditors
 Imports SytaVan.CLE__CLDP
 Imports SytaVan.CLE__CLDR

@@ -1,5 +1,3 @@
-Imports BasicFunct, ClasseFunzionale
-
 Partial Class FRMPEIMPO
     Inherits FRM__CHIL
 

@@ -1,5 +1,4 @@
 Imports System.Windows.Forms, System.Diagnostics, System.IO
-Imports BasicFunct, BusinessFunct, ClasseFunzionale, CLorn
 
 Partial Public Class FRMPEIMPO
 
