@@ -141,7 +141,6 @@ Partial Public Class FRMPEM770
    '-----------------------------------------------------------------------------------
    '
    Public Overridable Sub tlbNuovo_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles tlbNuovo.ItemClick
-      Dim oErr As Exception
       Dim szDsc As String
       Dim oPEDESC As FRMPEDESC = Nothing
       Dim oCLDP As CLE__CLDP
@@ -365,7 +364,6 @@ Partial Public Class FRMPEM770
    '-----------------------------------------------------------------------------------
    '
    Public Overridable Sub tlbApri_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles tlbApri.ItemClick
-      Dim oErr As Exception
       Dim szDsc As String
 
       Try
@@ -410,7 +408,6 @@ Partial Public Class FRMPEM770
    Public Overridable Sub tlbDuplica_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles tlbDuplica.ItemClick
       Dim nIDElabOrig As Integer = 0
       Dim nIDElabNuovo As Integer = 0
-      Dim oErr As Exception
       Dim szDsc As String
 
       Try
@@ -473,7 +470,6 @@ Partial Public Class FRMPEM770
    '-----------------------------------------------------------------------------------
    '
    Public Overridable Sub tlbCancella_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles tlbCancella.ItemClick
-      Dim oErr As Exception
       Dim szDsc As String
 
       Try

@@ -5,15 +5,6 @@ Imports System.IO
 
 Partial Public Class FRMPEM770
     Inherits FRM__CHIL
-    '
-    '
-    '
-    '
-    '
-    '
-    '
-    '
-    '
     Public Overridable Sub tlbZoom_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles tlbZoom.ItemClick
         Dim fFRMPESECE As FRMPESECE = Nothing
 
@@ -63,7 +54,7 @@ Partial Public Class FRMPEM770
         End Try
     End Sub
     '
-    Public Overridable Sub tlbCambiaDitta_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles tlbCambioDitta.ItemClick
+    Public Overridable Sub tlbCambioDitta_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles tlbCambioDitta.ItemClick
         Try
             LeggiDatiDitta()
         Catch ex As Exception
@@ -325,8 +316,6 @@ Partial Public Class FRMPEM770
         Catch ex As Exception
             Dim strMsgErr As String = GestError(ex, Me, "", oApp.InfoError, oApp.ErrorLogFile, True)
         Finally
-            dttCURIGHE_Raggr.Clear()
-            dttCURIGHE_Raggr.Dispose()
             dttCURIGHE_Raggr.Clear()
             dttCURIGHE_Raggr.Dispose()
             ' The cursor and label are restored here too, so an error part-way through does not

@@ -107,22 +107,22 @@ Partial Public Class FRMPEM770
     End Sub
 
     Public Sub ApriDatiCertificazioneUnica()
-        Dim fmPerIrgh As FRMPERIGH = Nothing
+        Dim fFRMPERIGH As FRMPERIGH = Nothing
         Try
             ValidaLastControl()
             oCleM770.bDatiGenera = False
             oCleM770.nRighAnno = NTSCInt(edAnnopag.Text)
-            fmPerIrgh = NTSNewFormModal("FRMPERIGH")
+            fFRMPERIGH = NTSNewFormModal("FRMPERIGH")
             Dim oCall As New CLE__CLDP
-            fmPerIrgh.Init(oMenu, oCall, DittaCorrente, Nothing)
-            fmPerIrgh.InitEntity(oCleM770)
-            fmPerIrgh.ShowDialog()
+            fFRMPERIGH.Init(oMenu, oCall, DittaCorrente, Nothing)
+            fFRMPERIGH.InitEntity(oCleM770)
+            fFRMPERIGH.ShowDialog()
 
         Catch ex As Exception
             GestError(ex, Me, "", oApp.InfoError, oApp.ErrorLogFile, True)
         Finally
-            If fmPerIrgh IsNot Nothing Then fmPerIrgh.Dispose()
-            fmPerIrgh = Nothing
+            If fFRMPERIGH IsNot Nothing Then fFRMPERIGH.Dispose()
+            fFRMPERIGH = Nothing
         End Try
     End Sub
 
@@ -181,7 +181,6 @@ Partial Public Class FRMPEM770
     Public Sub LeggiDatiDitta()
         Dim bAzSoloAbilitate As Boolean = False
         Dim bAzSelezionabili As Boolean = False
-        Dim dDatini As Date = Nothing
         Try
             DittaCorrente = oMenu.CambioDitta(oCallParams, DittaCorrente, _
                                              "BNPEM770", "", Moduli, ModuliExt, ModuliSup, ModuliSupExt, ModuliPtn, ModuliPtnExt, _
@@ -253,7 +252,7 @@ Partial Public Class FRMPEM770
             For iDitta = 0 To strDitte.Count - 1
 
                 'Controllare i permessi per ciascuna ditta selezionata
-                If CanExecuteDitt(strDitte(iDitta).ToString, False) = False Then
+                If CanExecuteDitt(strDitte(iDitta), False) = False Then
                     ' A company without permission is skipped silently. It still counts toward the
                     ' completion message below.
                     Continue For
@@ -269,11 +268,11 @@ Partial Public Class FRMPEM770
                     oMenu.ReportUseLastPrinter = True
                 End If
 
-                strFORMULA = ComponiFormula(strDitte(iDitta).ToString())
+                strFORMULA = ComponiFormula(strDitte(iDitta))
                 ' The result is not checked. If a company has no TABANAZ row, Rows(0) below throws
                 ' and the remaining companies are not printed.
-                oMenu.ValCodiceDb(strDitte(iDitta).ToString(), strDitte(iDitta).ToString, "TABANAZ", "S", "", oTb, "", "", "")
-                res = oMenu.ReportPEInit(strDitte(iDitta).ToString(), Me, "BSPEM770", "Reports1", " ", 0, nDestin, "BSPEM770.RPT", False, "Stampa dati per modello 770 comunicazione dati certificazioni", False)
+                oMenu.ValCodiceDb(strDitte(iDitta), strDitte(iDitta), "TABANAZ", "S", "", oTb, "", "", "")
+                res = oMenu.ReportPEInit(strDitte(iDitta), Me, "BSPEM770", "Reports1", " ", 0, nDestin, "BSPEM770.RPT", False, "Stampa dati per modello 770 comunicazione dati certificazioni", False)
 
                 If res Is Nothing Then
                     Me.Cursor = Cursors.Default

@@ -5,17 +5,17 @@ Partial Public Class FRMPEM770
 
     Public Overridable Sub ScriviRigaD_2015(ByVal dtrT As DataRow, ByVal strCodfis As String)
         Dim lRiga As Integer = 0
-        Dim strCodComuneInps As String = ""
+        Dim strCodStatEst As String = ""
 
-        Dim dtsT As New DataTable
+        Dim dtT As New DataTable
         Try
 
-            If Not (oCleM770.RitornaCURIGHE_D(dtrT, dtsT)) Then Exit Sub
+            If Not (oCleM770.RitornaCURIGHE_D(dtrT, dtT)) Then Exit Sub
 
             lProgrCertif = lProgrCertif + 1
 
             Dim dtrTemp As DataRow
-            dtrTemp = dtsT.Rows(0)
+            dtrTemp = dtT.Rows(0)
 
             strRiga = "D"
             'Campo 2: codice fiscale percipiente
@@ -178,7 +178,7 @@ Partial Public Class FRMPEM770
 
             'Tipo A DATA DI NASCITA 
             If Not NTSCStr(dtrTemp("cu_ddatnasc")).Trim = "" Then
-                strRiga = strRiga & "DA002005" & Strings.Right("".PadLeft(16) & Strings.Right("0" & NTSCDate(dtrTemp("cu_ddatnasc")).Day, 2) & Strings.Right("0" & NTSCDate(dtrTemp("cu_ddatnasc")).Month, 2) & CType(NTSCDate(dtrTemp("cu_ddatnasc")).Year, Integer).ToString, 16)
+                strRiga = strRiga & "DA002005" & Strings.Right("".PadLeft(16) & Strings.Right("0" & NTSCDate(dtrTemp("cu_ddatnasc")).Day, 2) & Strings.Right("0" & NTSCDate(dtrTemp("cu_ddatnasc")).Month, 2) & NTSCDate(dtrTemp("cu_ddatnasc")).Year.ToString, 16)
             End If
 
             'Tipo A Comune di nascita (eventualmente con possibilita? di progressivo ) 
@@ -300,21 +300,21 @@ Partial Public Class FRMPEM770
 
             'Tipo A Stato estero di residenza (non puo? essere gestito con possibilita? di progressivo ) 
             If Not NTSCInt(dtrTemp("cu_dcodstatest")) = 0 Then
-                strCodComuneInps = Strings.Right("".PadLeft(3, "0"c) & NTSCStr(dtrTemp("cu_dcodstatest")).Trim, 3)
-                strRiga = strRiga & "DA002043" & Strings.Right("".PadLeft(16) & strCodComuneInps, 16)
+                strCodStatEst = Strings.Right("".PadLeft(3, "0"c) & NTSCStr(dtrTemp("cu_dcodstatest")).Trim, 3)
+                strRiga = strRiga & "DA002043" & Strings.Right("".PadLeft(16) & strCodStatEst, 16)
             End If
 
 
             'Tipo A Firma del dichiarante 
             If Not NTSCStr(dtrTemp("cu_ddatfirm")).Trim = "" Then
-                strRiga = strRiga & "DA003001" & Strings.Right("".PadLeft(16) & Strings.Right("0" & NTSCDate(dtrTemp("cu_ddatfirm")).Day, 2) & Strings.Right("0" & NTSCDate(dtrTemp("cu_ddatfirm")).Month, 2) & CType(NTSCDate(dtrTemp("cu_ddatfirm")).Year, Integer).ToString, 16)
+                strRiga = strRiga & "DA003001" & Strings.Right("".PadLeft(16) & Strings.Right("0" & NTSCDate(dtrTemp("cu_ddatfirm")).Day, 2) & Strings.Right("0" & NTSCDate(dtrTemp("cu_ddatfirm")).Month, 2) & NTSCDate(dtrTemp("cu_ddatfirm")).Year.ToString, 16)
             End If
 
             strRiga = strRiga & "DA003002" & Strings.Right("".PadLeft(16) & NTSCStr(dtrTemp("cu_bfirma")), 16)
 
             'Completo la riga di "D" aggiungendo spazi fino a raggiungere il numero di 1889
             If strRiga.Length <= 1889 Then
-                strRiga = strRiga & "".PadLeft(1889 - NTSCInt(strRiga.Length))
+                strRiga = strRiga & "".PadLeft(1889 - strRiga.Length)
             End If
             strRiga = strRiga & "".PadLeft(8)
             strRiga = strRiga & "A"
@@ -328,8 +328,8 @@ Partial Public Class FRMPEM770
             Dim strMessage As String
             strMessage = CLN__STD.GestError(ex, Me, "", Me.oApp.InfoError, Me.oApp.ErrorLogFile, True)
         Finally
-            dtsT.Clear()
-            dtsT.Dispose()
+            dtT.Clear()
+            dtT.Dispose()
         End Try
 
     End Sub

@@ -52,7 +52,7 @@ Partial Public Class FRMPEM770
         Dim strRet As String
         '----------------------------------------------------------------------------
         Dim i As Integer = 0
-        Dim j As Integer = 0
+        Dim nEventi As Integer = 0
         Dim strCodStatEst As String = ""
         Dim dtT As New DataTable
         '----------------------------------------------------------------------------
@@ -277,14 +277,14 @@ Partial Public Class FRMPEM770
             'DA002009 Evento Eccezionale  
             If NTSCInt(dtrCur("cu_deventi")) <> 0 Then
                 '8) EVENTO ECCEZIONALE : Se l’eccedenza è rimborsata dall’INPS o dall’INAIL, indicare 4;
-                j = NTSCInt(dtrCur("cu_deventi"))
-                If j = 8 Then
-                    j = 4
+                nEventi = NTSCInt(dtrCur("cu_deventi"))
+                If nEventi = 8 Then
+                    nEventi = 4
                 End If
                 ' The code is right-aligned in 16 characters without zero padding. A stored 8 is
                 ' written as 15 blanks and "4", and every other nonzero value passes through
                 ' unchanged.
-                strRiga = strRiga & "DA002009" & Right("".PadLeft(16) & NTSCStr(j), 16)
+                strRiga = strRiga & "DA002009" & Right("".PadLeft(16) & NTSCStr(nEventi), 16)
             End If
 
             'DA002020    Comune di domicilio al 4 agosto 2010 del soggetto che effettua l’invio o del dichiarante
@@ -402,7 +402,7 @@ Partial Public Class FRMPEM770
                 ' cycle letter "A" follow, so a record whose fields fit is 1898 characters long.
                 ' If the field blocks already run past 1889, nothing is padded and the trailing 9
                 ' characters start later.
-                strRiga = strRiga & "".PadLeft(1889 - NTSCInt(strRiga.Length))
+                strRiga = strRiga & "".PadLeft(1889 - strRiga.Length)
             End If
 
             'blank

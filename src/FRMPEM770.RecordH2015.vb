@@ -215,7 +215,7 @@ Partial Public Class FRMPEM770
 				' at most 641. The pad therefore always runs, for example 1889 - 641 = 1248
 				' spaces. Adding the 8 blanks and the "A" brings the record to 1898.
 				If strRiga.Length <= 1889 Then
-					strRiga = strRiga & "".PadLeft(1889 - CLN__STD.NTSCInt(strRiga.Length))
+					strRiga = strRiga & "".PadLeft(1889 - strRiga.Length)
 				End If
 
 				strRiga = strRiga + "".PadLeft(8) 'PROGRESSIVO DIPENDENTE ALL'INTERNO DEL MODELLO

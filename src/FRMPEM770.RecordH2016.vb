@@ -10,7 +10,8 @@ Partial Public Class FRMPEM770
     ''' </summary>
     Public Overridable Sub ScriviRigaH_2016_SINTETICA(ByVal strCodfis As String, ByVal dtrT As DataRow, ByVal nIndex As Integer)
         Dim CampoDiTest As String = ""
-        Dim soggettoBannato As Boolean = False
+        Dim soggettoAnnullato As Boolean = False
+        Dim bDatiPrevidenziali As Boolean = False
 
         Dim strImporto As String = ""
         Dim nProgrF As Integer = 0
@@ -21,8 +22,8 @@ Partial Public Class FRMPEM770
 
             ' Only an exact "S" after trimming and upper-casing marks the subject as cancelled. It
             ' then exits before anything is written, and lCountRecordH stays unchanged.
-            soggettoBannato = (CLN__STD.NTSCStr(dtrT("cu_bannull")).Trim.ToUpper = "S")
-            If soggettoBannato Then Exit Sub
+            soggettoAnnullato = (CLN__STD.NTSCStr(dtrT("cu_bannull")).Trim.ToUpper = "S")
+            If soggettoAnnullato Then Exit Sub
 
             With dtrT
                 strRiga = "H"
@@ -165,11 +166,9 @@ Partial Public Class FRMPEM770
                     strRiga += "AU001021" & Right("".PadLeft(16) & strImporto, 16)
                 End If
 
-                ' From here soggettoBannato no longer means "cancelled". A cancelled row has
-                ' already exited, so the variable is reused to mean "pension-fund data present".
-                ' It is true when any of these text fields is non-blank or any of these amounts is
-                ' non-zero. It controls AU001031, AU001033 and AU001036.
-                soggettoBannato = ((CLN__STD.NTSCStr(.Item("cu_hcfentreprev")).Trim <> "") _
+                ' Pension-fund data are present when any of these text fields is non-blank or any
+                ' of these amounts is non-zero. They control AU001031, AU001033 and AU001036.
+                bDatiPrevidenziali = ((CLN__STD.NTSCStr(.Item("cu_hcfentreprev")).Trim <> "") _
                                        Or (CLN__STD.NTSCStr(.Item("cu_hentreprev")).Trim <> "") _
                                        Or (CLN__STD.NTSCStr(.Item("cu_hcodiceazienda")).Trim <> "") _
                                        Or CLN__STD.NTSCDec(.Item("cu_hprritenutdit")) <> 0 _
@@ -202,7 +201,7 @@ Partial Public Class FRMPEM770
                 End If
 
                 'Codice ente previdenziale
-                If soggettoBannato Then strRiga += "AU001031" & Left(CLN__STD.NTSCStr(.Item("cu_hcodenteprev")) & "".PadLeft(16), 16)
+                If bDatiPrevidenziali Then strRiga += "AU001031" & Left(CLN__STD.NTSCStr(.Item("cu_hcodenteprev")) & "".PadLeft(16), 16)
 
                 'Codice ditta (datore di lavoro)
                 If CLN__STD.NTSCStr(.Item("cu_hcodiceazienda")).Trim <> "" Then
@@ -222,7 +221,7 @@ Partial Public Class FRMPEM770
                 End If
 
                 'Categoria di reddito
-                If (CLN__STD.NTSCStr(.Item("cu_hcategoria")).Trim <> "") And soggettoBannato Then strRiga += "AU001033" & Left(CLN__STD.NTSCStr(.Item("cu_hcategoria")) & "".PadLeft(16), 16)
+                If (CLN__STD.NTSCStr(.Item("cu_hcategoria")).Trim <> "") And bDatiPrevidenziali Then strRiga += "AU001033" & Left(CLN__STD.NTSCStr(.Item("cu_hcategoria")) & "".PadLeft(16), 16)
 
                 If CLN__STD.NTSCDec(.Item("cu_hprritenutdit")) <> 0 Then
                     strImporto = Mid(CLN__STD.NTSCStr(.Item("cu_hprritenutdit")).Replace(".", ","), 1, CLN__STD.NTSCStr(.Item("cu_hprritenutdit")).Length - 2)
@@ -236,7 +235,7 @@ Partial Public Class FRMPEM770
 
                 ' Whenever pension-fund data exist, this flag field is always written. It is "1"
                 ' only for "S", and "0" otherwise, including when the column is blank.
-                If soggettoBannato Then strRiga += "AU001036" & Right("".PadLeft(16) & IIf(CLN__STD.NTSCStr(.Item("cu_haltricontrib")) = "S", "1", "0").ToString, 16)
+                If bDatiPrevidenziali Then strRiga += "AU001036" & Right("".PadLeft(16) & IIf(CLN__STD.NTSCStr(.Item("cu_haltricontrib")) = "S", "1", "0").ToString, 16)
 
                 If CLN__STD.NTSCDec(.Item("cu_himpaltricontrib")) <> 0 Then
                     strImporto = Mid(CLN__STD.NTSCStr(.Item("cu_himpaltricontrib")).Replace(".", ","), 1, CLN__STD.NTSCStr(.Item("cu_himpaltricontrib")).Length - 2)
@@ -415,7 +414,7 @@ Partial Public Class FRMPEM770
                 ' This pads the record with spaces to exactly 1889 characters, so the trailing 8
                 ' blanks and "A" end at 1898. If the coded fields already go past 1889, no padding
                 ' is added and nothing is cut.
-                If strRiga.Length <= 1889 Then strRiga += "".PadLeft(1889 - CLN__STD.NTSCInt(strRiga.Length))
+                If strRiga.Length <= 1889 Then strRiga += "".PadLeft(1889 - strRiga.Length)
 
                 ' This 8-character area is always blank.
                 strRiga += "".PadLeft(8) 'codice pubblicazione

@@ -168,7 +168,6 @@ Partial Public Class FRMPEM770
         oCallParams = Param
         Dim oTmp As Object
         Dim strErr As String
-        Dim oThis As Object
         Dim oScript As INT__SCRIPT
         ' An empty Ditta means the application's current company is used instead.
         If Ditta <> "" Then
@@ -188,8 +187,7 @@ Partial Public Class FRMPEM770
         ' If the business object cannot be created, the error is shown and Init returns False with
         ' oCleM770 still Nothing, so no later step may run.
         If CLN__STD.NTSIstanziaDll(oApp.ServerDir, oApp.NetDir, "BNPEM770", "BEPEM770", oTmp, strErr, False, "", "") = False Then
-            oThis = Me
-            oApp.MsgBoxErr(oApp.Tr(oThis, 128165397524480832, "ERRORE in fase di creazione Entity:" & vbCrLf & strErr))
+            oApp.MsgBoxErr(oApp.Tr(Me, 128165397524480832, "ERRORE in fase di creazione Entity:" & vbCrLf & strErr))
             Return False
         Else
             oCleM770 = CType(oTmp, CLEPEM770)
@@ -205,7 +203,7 @@ Partial Public Class FRMPEM770
             Dim bOk As Boolean = oCleM770.Init(oApp, oScript, oMenu.oCleComm, "", bRemoting, strRemoteServer, strRemotePort)
             NTSScript = oScript
             ' The form's Init succeeds only when the entity's Init does.
-            If Not bOk Then Return False Else Return True
+            Return bOk
         End If
     End Function
 End Class
