@@ -68,12 +68,10 @@ Public Class FRMPECAPE
 
     Public Overridable Sub FRMPECAPE_ActivatedFirst(sender As Object, e As EventArgs) Handles Me.ActivatedFirst
         Try
-            Dim strPrevi As String
             ' An empty or unknown code falls to Case Else, so a new record starts on O.
-            strPrevi = oCleM770.strCapeCodice
 
             ' inizio modifica - 22/06/2021
-            Select Case strPrevi
+            Select Case oCleM770.strCapeCodice
 
                 Case "O"
                     opO.Checked = True

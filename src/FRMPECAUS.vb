@@ -115,8 +115,8 @@ Partial Public Class FRMPECAUS
                 ' Only the first character chooses the tab. For example, "M2" starts with 'M'
                 ' (77), which is inside 65–80 (A to P), so the first tab opens. Any other first
                 ' character, including a digit, opens the second tab.
-                Dim sLeft As Integer = Asc(Left(oCleM770.strCausCausale.Trim.ToUpper, 1))
-                If sLeft >= 65 AndAlso sLeft <= 80 Then
+                Dim nPrimoCar As Integer = Asc(Left(oCleM770.strCausCausale.Trim.ToUpper, 1))
+                If nPrimoCar >= 65 AndAlso nPrimoCar <= 80 Then
                     tsCauc.SelectedTabPageIndex = 0
                 Else
                     tsCauc.SelectedTabPageIndex = 1

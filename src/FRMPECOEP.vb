@@ -42,8 +42,8 @@ Public Class FRMPECOEP
             Call Me.NTSScriptExec("InitControls", Me, Nothing)
 
 
-        Catch Err As Exception
-            Dim ErrString As String = CLN__STD.GestError(Err, Me, "", oApp.InfoError, oApp.ErrorLogFile, True)
+        Catch ex As Exception
+            Dim ErrString As String = CLN__STD.GestError(ex, Me, "", oApp.InfoError, oApp.ErrorLogFile, True)
         End Try
 
         MyBase.InitControlsBeginEndInit(Me, True)
@@ -71,8 +71,8 @@ Public Class FRMPECOEP
 
             GctlApplicaDefaultValue(False)
 
-        Catch Err As Exception
-            Dim ErrString As String = CLN__STD.GestError(Err, Me, "", oApp.InfoError, oApp.ErrorLogFile, True)
+        Catch ex As Exception
+            Dim ErrString As String = CLN__STD.GestError(ex, Me, "", oApp.InfoError, oApp.ErrorLogFile, True)
         End Try
 
     End Sub
@@ -100,8 +100,8 @@ Public Class FRMPECOEP
             End Select
 
 
-        Catch Err As Exception
-            Dim ErrString As String = CLN__STD.GestError(Err, Me, "", oApp.InfoError, oApp.ErrorLogFile, True)
+        Catch ex As Exception
+            Dim ErrString As String = CLN__STD.GestError(ex, Me, "", oApp.InfoError, oApp.ErrorLogFile, True)
 
         End Try
     End Sub
@@ -115,8 +115,8 @@ Public Class FRMPECOEP
                 Call cmdOk_Click(Me, Nothing)
 
             End If
-        Catch Err As Exception
-            Dim ErrString As String = CLN__STD.GestError(Err, Me, "", oApp.InfoError, oApp.ErrorLogFile, True)
+        Catch ex As Exception
+            Dim ErrString As String = CLN__STD.GestError(ex, Me, "", oApp.InfoError, oApp.ErrorLogFile, True)
         End Try
     End Sub
     Public Sub cmdOk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdOk.Click
@@ -135,8 +135,8 @@ Public Class FRMPECOEP
 
             Me.Close()
 
-        Catch Err As Exception
-            Dim ErrString As String = CLN__STD.GestError(Err, Me, "", oApp.InfoError, oApp.ErrorLogFile, True)
+        Catch ex As Exception
+            Dim ErrString As String = CLN__STD.GestError(ex, Me, "", oApp.InfoError, oApp.ErrorLogFile, True)
         End Try
 
 
@@ -145,8 +145,8 @@ Public Class FRMPECOEP
     Public Sub cmdAnnulla_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdAnnulla.Click
         Try
             Me.Close()
-        Catch Err As Exception
-            Dim ErrString As String = CLN__STD.GestError(Err, Me, "", oApp.InfoError, oApp.ErrorLogFile, True)
+        Catch ex As Exception
+            Dim ErrString As String = CLN__STD.GestError(ex, Me, "", oApp.InfoError, oApp.ErrorLogFile, True)
         End Try
     End Sub
 
