@@ -24,10 +24,10 @@ Partial Public Class FRMPERIGH
 #End Region
 
 #Region "Eventi Form"
-    Public Overridable Sub FRMEFRIGH_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Public Overridable Sub FRMPERIGH_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Dim nAnno As Integer
-        Dim nRigaPrec As Integer
+        Dim nRiga As Integer
         Dim strErrore As String
 
         Try
@@ -91,8 +91,8 @@ Partial Public Class FRMPERIGH
             ' With a single row there can be no duplicate. Each row is counted against the whole
             ' table, and the loop stops at the first duplicate, so only one warning is shown.
             If dsPerc.Tables(oCleM770.strRigh).Rows.Count > 1 Then
-                For nRigaPrec = 0 To dsPerc.Tables(oCleM770.strRigh).Rows.Count - 1
-                    drCurr = dsPerc.Tables(oCleM770.strRigh).Rows(nRigaPrec)
+                For nRiga = 0 To dsPerc.Tables(oCleM770.strRigh).Rows.Count - 1
+                    drCurr = dsPerc.Tables(oCleM770.strRigh).Rows(nRiga)
                     If dsPerc.Tables(oCleM770.strRigh).Select("cu_dprogr = " & NTSCInt(drCurr.Item("cu_dprogr"))).Length > 1 Then
                         oApp.MsgBoxInfo(oApp.Tr(Me, 130994905802765765, "Attenzione!" & vbCrLf & "Esistono dati estratti riferiti allo stesso numero progressivo." & vbCrLf & "Il primo trovato è il progressivo N° '|" & NTSCStr(drCurr.Item("cu_dprogr")) & "|'." & vbCrLf & "Controllare i dati estratti ricordandosi di procedere con l'apposita funzione di menù:" & vbCrLf & " . Aggiorna in dati anagrafici delle righe selezionate"))
                         Exit For
@@ -120,7 +120,7 @@ Partial Public Class FRMPERIGH
         End Try
     End Sub
 
-    Public Overridable Sub FRMEFRIGH_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Public Overridable Sub FRMPERIGH_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         Try
             dcRigh.Dispose()
             dsRigh.Dispose()
@@ -132,7 +132,7 @@ Partial Public Class FRMPERIGH
     ''' Pending edits in both grids are saved before closing. If either save fails, closing is
     ''' cancelled. bInUscita stays True only during these saves.
     ''' </summary>
-    Public Overridable Sub FRMEFRIGH_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Public Overridable Sub FRMPERIGH_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Dim strErrore As String
         Try
             bInUscita = True

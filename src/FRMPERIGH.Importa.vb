@@ -10,19 +10,19 @@ Partial Public Class FRMPERIGH
         Dim strRec As String
         Dim strLine As String
         Dim strMyTesto As String
-        Dim sw As StreamReader
-        Dim srErrori As StreamWriter = Nothing
-        Dim srAvvisi As StreamWriter = Nothing
+        Dim sr As StreamReader
+        Dim swErrori As StreamWriter = Nothing
+        Dim swAvvisi As StreamWriter = Nothing
         Dim nCounter As Integer
         Dim strErrori As New StringBuilder
         Dim strAvvisi As New StringBuilder
-        Dim bRecordValido As Boolean
-        Dim bRecordValidoPerAvvisi As Boolean
+        Dim bIntestazioneErrori As Boolean
+        Dim bIntestazioneAvvisi As Boolean
         Dim strMessaggio As String
 
-        sw = Nothing
-        bRecordValido = False
-        bRecordValidoPerAvvisi = False
+        sr = Nothing
+        bIntestazioneErrori = False
+        bIntestazioneAvvisi = False
         nCounter = 0
         Try
 
@@ -30,10 +30,10 @@ Partial Public Class FRMPERIGH
             ' an exception.
             oCleM770.bInImportAscii = True
 
-            sw = New StreamReader(strFile)
+            sr = New StreamReader(strFile)
 
             Do
-                strRec = sw.ReadLine
+                strRec = sr.ReadLine
                 If strRec Is Nothing Then
                     Exit Do
                 Else
@@ -45,8 +45,8 @@ Partial Public Class FRMPERIGH
                     nCounter += 1
                     ' Both flags are reset per record, before any WriteLogImport call for that
                     ' record.
-                    bRecordValido = False
-                    bRecordValidoPerAvvisi = False
+                    bIntestazioneErrori = False
+                    bIntestazioneAvvisi = False
                 End If
 
                 ' The field widths below add up to exactly 992. That is 604 characters up to the
@@ -56,7 +56,7 @@ Partial Public Class FRMPERIGH
                 ' were stripped fails on every shortened line.
                 If strRec.Length <> 992 Then
                     strMessaggio = "Il record ha una lunghezza (" & strLine.Length & ") non corrispondente a quella richiesta da tracciato (992). Verrà scartato."
-                    WriteLogImport(strErrori, bRecordValido, nCounter, strLine, strMessaggio)
+                    WriteLogImport(strErrori, bIntestazioneErrori, nCounter, strLine, strMessaggio)
                     Continue Do
                 End If
 
@@ -69,7 +69,7 @@ Partial Public Class FRMPERIGH
                     Case " ", "I", "A"
                     Case Else
                         strMessaggio = "Il record ha nel campo Tipo Importazione un valore non valido '" & strCr_TipoImportazione & "', il record verrà comunque valutato utilizzando come Tipo Importazione=' '."
-                        WriteLogImport(strAvvisi, bRecordValidoPerAvvisi, nCounter, strLine, strMessaggio)
+                        WriteLogImport(strAvvisi, bIntestazioneAvvisi, nCounter, strLine, strMessaggio)
                         strCr_TipoImportazione = " "
                 End Select
                 strRec = strRec.Substring(1)
@@ -112,7 +112,7 @@ Partial Public Class FRMPERIGH
                 End If
                 If nDConto = 0 Then
                     strMessaggio = "Non è stata trovata alcuna anagrafica fornitore con i campi Codice Fiscale, Partita IVA e Codice Riferimento indicati sul record. Verrà scartato."
-                    WriteLogImport(strErrori, bRecordValido, nCounter, strLine, strMessaggio)
+                    WriteLogImport(strErrori, bIntestazioneErrori, nCounter, strLine, strMessaggio)
                     Continue Do
                 End If
 
@@ -136,22 +136,22 @@ Partial Public Class FRMPERIGH
                     Case "S", "M", "F", ""
                     Case Else
                         strMessaggio = "Il record ha nel campo Sesso un valore non valido '" & strCX_Sesso & "', il record verrà comunque valutato utilizzando come Sesso=' '."
-                        WriteLogImport(strAvvisi, bRecordValidoPerAvvisi, nCounter, strLine, strMessaggio)
+                        WriteLogImport(strAvvisi, bIntestazioneAvvisi, nCounter, strLine, strMessaggio)
                         strCX_Sesso = ""
                 End Select
 
                 '8)CX_DataNascita
-                Dim strCX_DataNascita As Date = Nothing
+                Dim dCX_DataNascita As Date = Nothing
                 Try
                     ' The date is read as dd/mm/yyyy after trimming, so "05/03/1980" gives 5 March
                     ' 1980. A blank field, or one with leading spaces, makes Substring throw and
                     ' is logged like any other bad date. The fallback Nothing is Date.MinValue,
                     ' which the writes below treat as no date.
-                    strCX_DataNascita = New Date(NTSCInt(strRec.Substring(0, 10).Trim.Substring(6, 4)), NTSCInt(strRec.Substring(0, 10).Trim.Substring(3, 2)), NTSCInt(strRec.Substring(0, 10).Trim.Substring(0, 2)))
+                    dCX_DataNascita = New Date(NTSCInt(strRec.Substring(0, 10).Trim.Substring(6, 4)), NTSCInt(strRec.Substring(0, 10).Trim.Substring(3, 2)), NTSCInt(strRec.Substring(0, 10).Trim.Substring(0, 2)))
                 Catch ex As Exception
                     strMessaggio = "Il record ha nel campo Data nascita un valore non valido '" & strRec.Substring(0, 10) & "', il record verrà comunque valutato utilizzando come Data Nascita='          '."
-                    WriteLogImport(strAvvisi, bRecordValidoPerAvvisi, nCounter, strLine, strMessaggio)
-                    strCX_DataNascita = Nothing
+                    WriteLogImport(strAvvisi, bIntestazioneAvvisi, nCounter, strLine, strMessaggio)
+                    dCX_DataNascita = Nothing
                 End Try
                 strRec = strRec.Substring(10)
 
@@ -175,7 +175,7 @@ Partial Public Class FRMPERIGH
                     Case "A", "B", "C", "D", "E", "F", "G", "H", "K", "L", "M", "N", "P", "Q", "R", "S", "T", "T1", "T2", "T3", "T4", "U", "V", "W", "Y", "Z", "Z2", ""
                     Case Else
                         strMessaggio = "Il record ha nel campo Categoria un valore non valido '" & strCX_Categoria & "', il record verrà comunque valutato utilizzando come Categoria='  '."
-                        WriteLogImport(strAvvisi, bRecordValidoPerAvvisi, nCounter, strLine, strMessaggio)
+                        WriteLogImport(strAvvisi, bIntestazioneAvvisi, nCounter, strLine, strMessaggio)
                         strCX_Categoria = ""
                 End Select
 
@@ -190,7 +190,7 @@ Partial Public Class FRMPERIGH
                         strCX_Variazioni = "0"
                     Case Else
                         strMessaggio = "Il record ha nel campo Eventi eccez. un valore non valido '" & strCX_Variazioni & "', il record verrà comunque valutato utilizzando come Eventi eccez.='0'."
-                        WriteLogImport(strAvvisi, bRecordValidoPerAvvisi, nCounter, strLine, strMessaggio)
+                        WriteLogImport(strAvvisi, bIntestazioneAvvisi, nCounter, strLine, strMessaggio)
                         strCX_Variazioni = "0"
                 End Select
                 strRec = strRec.Substring(1)
@@ -246,23 +246,23 @@ Partial Public Class FRMPERIGH
                 strRec = strRec.Substring(100)
 
                 '18)PS_CodiceStatoEstero
-                Dim strPS_CodiceStatoEstero As Integer
-                strPS_CodiceStatoEstero = 0
+                Dim nPS_CodiceStatoEstero As Integer
+                nPS_CodiceStatoEstero = 0
                 Try
                     ' An empty field gives 0 with no warning. Non-numeric text makes CInt throw
                     ' and lands in the Catch, which logs the same warning. The range test catches
                     ' values such as "-12".
                     If (strRec.Substring(0, 4).Trim <> "") AndAlso Not (CInt(strRec.Substring(0, 4).Trim) >= 0 And CInt(strRec.Substring(0, 4).Trim) <= 9999) Then
                         strMessaggio = "Il record ha nel campo Cod. stato estero un valore non valido '" & strRec.Substring(0, 4) & "', il record verrà comunque valutato utilizzando come Cod. stato estero='0'."
-                        WriteLogImport(strAvvisi, bRecordValidoPerAvvisi, nCounter, strLine, strMessaggio)
-                        strPS_CodiceStatoEstero = 0
+                        WriteLogImport(strAvvisi, bIntestazioneAvvisi, nCounter, strLine, strMessaggio)
+                        nPS_CodiceStatoEstero = 0
                     Else
-                        strPS_CodiceStatoEstero = NTSCInt(strRec.Substring(0, 4).Trim)
+                        nPS_CodiceStatoEstero = NTSCInt(strRec.Substring(0, 4).Trim)
                     End If
                 Catch ex As Exception
                     strMessaggio = "Il record ha nel campo Cod. stato estero un valore non valido '" & strRec.Substring(0, 4) & "', il record verrà comunque valutato utilizzando come Cod. stato estero='0'."
-                    WriteLogImport(strAvvisi, bRecordValidoPerAvvisi, nCounter, strLine, strMessaggio)
-                    strPS_CodiceStatoEstero = 0
+                    WriteLogImport(strAvvisi, bIntestazioneAvvisi, nCounter, strLine, strMessaggio)
+                    nPS_CodiceStatoEstero = 0
                 End Try
                 strRec = strRec.Substring(4)
 
@@ -276,7 +276,7 @@ Partial Public Class FRMPERIGH
                     Case "S", "N"
                     Case Else
                         strMessaggio = "Il record ha nel campo Flag conferma un valore non valido '" & strPS_FlagConfermaDati & "', il record verrà comunque valutato utilizzando come Flag conferma='N'."
-                        WriteLogImport(strAvvisi, bRecordValidoPerAvvisi, nCounter, strLine, strMessaggio)
+                        WriteLogImport(strAvvisi, bIntestazioneAvvisi, nCounter, strLine, strMessaggio)
                         strPS_FlagConfermaDati = "N"
                 End Select
 
@@ -287,11 +287,11 @@ Partial Public Class FRMPERIGH
                 ' Causale is the only field, apart from the length and the supplier, whose failure
                 ' rejects the record; a blank causale is rejected too. Values are upper-cased and
                 ' trimmed first, so "l1" matches "L1" and "A " matches "A".
-                Select Case NTSCStr(strRHCausale)
+                Select Case strRHCausale
                     Case "A", "B", "C", "D", "E", "G", "H", "I", "L", "L1", "M", "M1", "N", "O", "O1", "P", "Q", "R", "S", "T", "U", "V", "V1", "W", "X", "Y", "Z"
                     Case Else
                         strMessaggio = "Nel record non è stata indicata una Causale valida. Verrà scartato."
-                        WriteLogImport(strErrori, bRecordValido, nCounter, strLine, strMessaggio)
+                        WriteLogImport(strErrori, bIntestazioneErrori, nCounter, strLine, strMessaggio)
                         Continue Do
                 End Select
 
@@ -303,14 +303,14 @@ Partial Public Class FRMPERIGH
                     ' unreadable one becomes 0 with a warning.
                     If (strRec.Substring(0, 4).Trim <> "") AndAlso Not (CInt(strRec.Substring(0, 4).Trim) >= 0 And CInt(strRec.Substring(0, 4).Trim) <= 9999) Then
                         strMessaggio = "Il record ha nel campo Anno un valore non valido '" & strRec.Substring(0, 4) & "', il record verrà comunque valutato utilizzando come Anno='0'."
-                        WriteLogImport(strAvvisi, bRecordValidoPerAvvisi, nCounter, strLine, strMessaggio)
+                        WriteLogImport(strAvvisi, bIntestazioneAvvisi, nCounter, strLine, strMessaggio)
                         nRHAnno = 0
                     Else
                         nRHAnno = NTSCInt(strRec.Substring(0, 4).Trim)
                     End If
                 Catch ex As Exception
                     strMessaggio = "Il record ha nel campo Anno un valore non valido '" & strRec.Substring(0, 4) & "', il record verrà comunque valutato utilizzando come Anno='0'."
-                    WriteLogImport(strAvvisi, bRecordValidoPerAvvisi, nCounter, strLine, strMessaggio)
+                    WriteLogImport(strAvvisi, bIntestazioneAvvisi, nCounter, strLine, strMessaggio)
                     nRHAnno = 0
                 End Try
                 strRec = strRec.Substring(4)
@@ -325,7 +325,7 @@ Partial Public Class FRMPERIGH
                     Case "S", "N"
                     Case Else
                         strMessaggio = "Il record ha nel campo Anticipazione un valore non valido '" & strRHAnticipazione & "', il record verrà comunque valutato utilizzando come Anticipazione='N'."
-                        WriteLogImport(strAvvisi, bRecordValidoPerAvvisi, nCounter, strLine, strMessaggio)
+                        WriteLogImport(strAvvisi, bIntestazioneAvvisi, nCounter, strLine, strMessaggio)
                         strRHAnticipazione = "N"
                 End Select
 
@@ -336,7 +336,7 @@ Partial Public Class FRMPERIGH
                 ' at 0. A failed parse only adds a warning; the record is still imported.
                 If Not GetImporto(strRec.Substring(0, 20), curRHTotlordo) Then
                     strMessaggio = "Il record ha nel campo Lordo corrisposto un valore non valido '" & strRec.Substring(0, 20) & "', il record verrà valutato utilizzando per il campo il valore 0."
-                    WriteLogImport(strAvvisi, bRecordValidoPerAvvisi, nCounter, strLine, strMessaggio)
+                    WriteLogImport(strAvvisi, bIntestazioneAvvisi, nCounter, strLine, strMessaggio)
                 End If
                 strRec = strRec.Substring(20)
 
@@ -344,7 +344,7 @@ Partial Public Class FRMPERIGH
                 Dim curRHNonSogg As Decimal = 0
                 If Not GetImporto(strRec.Substring(0, 20), curRHNonSogg) Then
                     strMessaggio = "Il record ha nel campo Non sogg. reg. conv. un valore non valido '" & strRec.Substring(0, 20) & "', il record verrà valutato utilizzando per il campo il valore 0."
-                    WriteLogImport(strAvvisi, bRecordValidoPerAvvisi, nCounter, strLine, strMessaggio)
+                    WriteLogImport(strAvvisi, bIntestazioneAvvisi, nCounter, strLine, strMessaggio)
                 End If
                 strRec = strRec.Substring(20)
 
@@ -358,7 +358,7 @@ Partial Public Class FRMPERIGH
                         strRHCodice = "0"
                     Case Else
                         strMessaggio = "Il record ha nel campo Codice un valore non valido '" & strRHCodice & "', il record verrà comunque valutato utilizzando come Codice='0'."
-                        WriteLogImport(strAvvisi, bRecordValidoPerAvvisi, nCounter, strLine, strMessaggio)
+                        WriteLogImport(strAvvisi, bIntestazioneAvvisi, nCounter, strLine, strMessaggio)
                         strRHCodice = "0"
                 End Select
                 strRec = strRec.Substring(1)
@@ -367,7 +367,7 @@ Partial Public Class FRMPERIGH
                 Dim curRHAltriNonSogg As Decimal = 0
                 If Not GetImporto(strRec.Substring(0, 20), curRHAltriNonSogg) Then
                     strMessaggio = "Il record ha nel campo Altri non soggetti un valore non valido '" & strRec.Substring(0, 20) & "', il record verrà valutato utilizzando per il campo il valore 0."
-                    WriteLogImport(strAvvisi, bRecordValidoPerAvvisi, nCounter, strLine, strMessaggio)
+                    WriteLogImport(strAvvisi, bIntestazioneAvvisi, nCounter, strLine, strMessaggio)
                 End If
                 strRec = strRec.Substring(20)
 
@@ -375,7 +375,7 @@ Partial Public Class FRMPERIGH
                 Dim curRHImponibile As Decimal = 0
                 If Not GetImporto(strRec.Substring(0, 20), curRHImponibile) Then
                     strMessaggio = "Il record ha nel campo Imponibile un valore non valido '" & strRec.Substring(0, 20) & "', il record verrà valutato utilizzando per il campo il valore 0."
-                    WriteLogImport(strAvvisi, bRecordValidoPerAvvisi, nCounter, strLine, strMessaggio)
+                    WriteLogImport(strAvvisi, bIntestazioneAvvisi, nCounter, strLine, strMessaggio)
                 End If
                 strRec = strRec.Substring(20)
 
@@ -383,7 +383,7 @@ Partial Public Class FRMPERIGH
                 Dim curRHRitenutaAcconto As Decimal = 0
                 If Not GetImporto(strRec.Substring(0, 20), curRHRitenutaAcconto) Then
                     strMessaggio = "Il record ha nel campo Riten. a titolo di acconto un valore non valido '" & strRec.Substring(0, 20) & "', il record verrà valutato utilizzando per il campo il valore 0."
-                    WriteLogImport(strAvvisi, bRecordValidoPerAvvisi, nCounter, strLine, strMessaggio)
+                    WriteLogImport(strAvvisi, bIntestazioneAvvisi, nCounter, strLine, strMessaggio)
                 End If
                 strRec = strRec.Substring(20)
 
@@ -391,7 +391,7 @@ Partial Public Class FRMPERIGH
                 Dim curRHRitenutaImposta As Decimal = 0
                 If Not GetImporto(strRec.Substring(0, 20), curRHRitenutaImposta) Then
                     strMessaggio = "Il record ha nel campo Riten. a titolo di imposta un valore non valido '" & strRec.Substring(0, 20) & "', il record verrà valutato utilizzando per il campo il valore 0."
-                    WriteLogImport(strAvvisi, bRecordValidoPerAvvisi, nCounter, strLine, strMessaggio)
+                    WriteLogImport(strAvvisi, bIntestazioneAvvisi, nCounter, strLine, strMessaggio)
                 End If
                 strRec = strRec.Substring(20)
 
@@ -399,7 +399,7 @@ Partial Public Class FRMPERIGH
                 Dim curRHRitenutaSospesa As Decimal = 0
                 If Not GetImporto(strRec.Substring(0, 20), curRHRitenutaSospesa) Then
                     strMessaggio = "Il record ha nel campo Ritenute sospese un valore non valido '" & strRec.Substring(0, 20) & "', il record verrà valutato utilizzando per il campo il valore 0."
-                    WriteLogImport(strAvvisi, bRecordValidoPerAvvisi, nCounter, strLine, strMessaggio)
+                    WriteLogImport(strAvvisi, bIntestazioneAvvisi, nCounter, strLine, strMessaggio)
                 End If
                 strRec = strRec.Substring(20)
 
@@ -407,7 +407,7 @@ Partial Public Class FRMPERIGH
                 Dim curRHAddizRegAcconto As Decimal = 0
                 If Not GetImporto(strRec.Substring(0, 20), curRHAddizRegAcconto) Then
                     strMessaggio = "Il record ha nel campo Addiz. reg. titolo acconto un valore non valido '" & strRec.Substring(0, 20) & "', il record verrà valutato utilizzando per il campo il valore 0."
-                    WriteLogImport(strAvvisi, bRecordValidoPerAvvisi, nCounter, strLine, strMessaggio)
+                    WriteLogImport(strAvvisi, bIntestazioneAvvisi, nCounter, strLine, strMessaggio)
                 End If
                 strRec = strRec.Substring(20)
 
@@ -415,7 +415,7 @@ Partial Public Class FRMPERIGH
                 Dim curRHAddizRegImposta As Decimal = 0
                 If Not GetImporto(strRec.Substring(0, 20), curRHAddizRegImposta) Then
                     strMessaggio = "Il record ha nel campo Addiz. reg. titolo imposta un valore non valido '" & strRec.Substring(0, 20) & "', il record verrà valutato utilizzando per il campo il valore 0."
-                    WriteLogImport(strAvvisi, bRecordValidoPerAvvisi, nCounter, strLine, strMessaggio)
+                    WriteLogImport(strAvvisi, bIntestazioneAvvisi, nCounter, strLine, strMessaggio)
                 End If
                 strRec = strRec.Substring(20)
 
@@ -423,7 +423,7 @@ Partial Public Class FRMPERIGH
                 Dim curRHAddizRegSospesa As Decimal = 0
                 If Not GetImporto(strRec.Substring(0, 20), curRHAddizRegSospesa) Then
                     strMessaggio = "Il record ha nel campo Addiz. reg. sospesa un valore non valido '" & strRec.Substring(0, 20) & "', il record verrà valutato utilizzando per il campo il valore 0."
-                    WriteLogImport(strAvvisi, bRecordValidoPerAvvisi, nCounter, strLine, strMessaggio)
+                    WriteLogImport(strAvvisi, bIntestazioneAvvisi, nCounter, strLine, strMessaggio)
                 End If
                 strRec = strRec.Substring(20)
 
@@ -431,7 +431,7 @@ Partial Public Class FRMPERIGH
                 Dim curRHAddizComAcconto As Decimal = 0
                 If Not GetImporto(strRec.Substring(0, 20), curRHAddizComAcconto) Then
                     strMessaggio = "Il record ha nel campo Addiz. comun. titolo acconto un valore non valido '" & strRec.Substring(0, 20) & "', il record verrà valutato utilizzando per il campo il valore 0."
-                    WriteLogImport(strAvvisi, bRecordValidoPerAvvisi, nCounter, strLine, strMessaggio)
+                    WriteLogImport(strAvvisi, bIntestazioneAvvisi, nCounter, strLine, strMessaggio)
                 End If
                 strRec = strRec.Substring(20)
 
@@ -439,7 +439,7 @@ Partial Public Class FRMPERIGH
                 Dim curRHAddizComImposta As Decimal = 0
                 If Not GetImporto(strRec.Substring(0, 20), curRHAddizComImposta) Then
                     strMessaggio = "Il record ha nel campo Addiz. comun. titolo imposta un valore non valido '" & strRec.Substring(0, 20) & "', il record verrà valutato utilizzando per il campo il valore 0."
-                    WriteLogImport(strAvvisi, bRecordValidoPerAvvisi, nCounter, strLine, strMessaggio)
+                    WriteLogImport(strAvvisi, bIntestazioneAvvisi, nCounter, strLine, strMessaggio)
                 End If
                 strRec = strRec.Substring(20)
 
@@ -447,7 +447,7 @@ Partial Public Class FRMPERIGH
                 Dim curRHAddizComSospesa As Decimal = 0
                 If Not GetImporto(strRec.Substring(0, 20), curRHAddizComSospesa) Then
                     strMessaggio = "Il record ha nel campo Addiz. comun. sospesa un valore non valido '" & strRec.Substring(0, 20) & "', il record verrà valutato utilizzando per il campo il valore 0."
-                    WriteLogImport(strAvvisi, bRecordValidoPerAvvisi, nCounter, strLine, strMessaggio)
+                    WriteLogImport(strAvvisi, bIntestazioneAvvisi, nCounter, strLine, strMessaggio)
                 End If
                 strRec = strRec.Substring(20)
 
@@ -455,7 +455,7 @@ Partial Public Class FRMPERIGH
                 Dim curRHImponibileAP As Decimal = 0
                 If Not GetImporto(strRec.Substring(0, 20), curRHImponibileAP) Then
                     strMessaggio = "Il record ha nel campo Imponibile anni prec. un valore non valido '" & strRec.Substring(0, 20) & "', il record verrà valutato utilizzando per il campo il valore 0."
-                    WriteLogImport(strAvvisi, bRecordValidoPerAvvisi, nCounter, strLine, strMessaggio)
+                    WriteLogImport(strAvvisi, bIntestazioneAvvisi, nCounter, strLine, strMessaggio)
                 End If
                 strRec = strRec.Substring(20)
 
@@ -463,7 +463,7 @@ Partial Public Class FRMPERIGH
                 Dim curRHRitenuteAP As Decimal = 0
                 If Not GetImporto(strRec.Substring(0, 20), curRHRitenuteAP) Then
                     strMessaggio = "Il record ha nel campo Ritenute anni prec. un valore non valido '" & strRec.Substring(0, 20) & "', il record verrà valutato utilizzando per il campo il valore 0."
-                    WriteLogImport(strAvvisi, bRecordValidoPerAvvisi, nCounter, strLine, strMessaggio)
+                    WriteLogImport(strAvvisi, bIntestazioneAvvisi, nCounter, strLine, strMessaggio)
                 End If
                 strRec = strRec.Substring(20)
 
@@ -471,7 +471,7 @@ Partial Public Class FRMPERIGH
                 Dim curPRRitenutaDitta As Decimal = 0
                 If Not GetImporto(strRec.Substring(0, 20), curPRRitenutaDitta) Then
                     strMessaggio = "Il record ha nel campo Riten. previdenz. carico ditta un valore non valido '" & strRec.Substring(0, 20) & "', il record verrà valutato utilizzando per il campo il valore 0."
-                    WriteLogImport(strAvvisi, bRecordValidoPerAvvisi, nCounter, strLine, strMessaggio)
+                    WriteLogImport(strAvvisi, bIntestazioneAvvisi, nCounter, strLine, strMessaggio)
                 End If
                 strRec = strRec.Substring(20)
 
@@ -479,7 +479,7 @@ Partial Public Class FRMPERIGH
                 Dim curPRRitenutaPercipiente As Decimal = 0
                 If Not GetImporto(strRec.Substring(0, 20), curPRRitenutaPercipiente) Then
                     strMessaggio = "Il record ha nel campo Riten. prev. carico percip. un valore non valido '" & strRec.Substring(0, 20) & "', il record verrà valutato utilizzando per il campo il valore 0."
-                    WriteLogImport(strAvvisi, bRecordValidoPerAvvisi, nCounter, strLine, strMessaggio)
+                    WriteLogImport(strAvvisi, bIntestazioneAvvisi, nCounter, strLine, strMessaggio)
                 End If
                 strRec = strRec.Substring(20)
 
@@ -487,7 +487,7 @@ Partial Public Class FRMPERIGH
                 Dim curPRSpeseImborsate As Decimal = 0
                 If Not GetImporto(strRec.Substring(0, 20), curPRSpeseImborsate) Then
                     strMessaggio = "Il record ha nel campo Spese rimborsate un valore non valido '" & strRec.Substring(0, 20) & "', il record verrà valutato utilizzando per il campo il valore 0."
-                    WriteLogImport(strAvvisi, bRecordValidoPerAvvisi, nCounter, strLine, strMessaggio)
+                    WriteLogImport(strAvvisi, bIntestazioneAvvisi, nCounter, strLine, strMessaggio)
                 End If
                 strRec = strRec.Substring(20)
 
@@ -495,7 +495,7 @@ Partial Public Class FRMPERIGH
                 Dim curPRRitenuteRimborsate As Decimal = 0
                 If Not GetImporto(strRec.Substring(0, 20), curPRRitenuteRimborsate) Then
                     strMessaggio = "Il record ha nel campo Ritenute rimborsate un valore non valido '" & strRec.Substring(0, 20) & "', il record verrà valutato utilizzando per il campo il valore 0."
-                    WriteLogImport(strAvvisi, bRecordValidoPerAvvisi, nCounter, strLine, strMessaggio)
+                    WriteLogImport(strAvvisi, bIntestazioneAvvisi, nCounter, strLine, strMessaggio)
                 End If
                 ' After the last field strRec is set to "" rather than Nothing, so the loop
                 ' condition stays true. The loop ends only through Exit Do at end of file.
@@ -541,8 +541,8 @@ Partial Public Class FRMPERIGH
                                     End If
                                     ' Comparing a Date with Nothing tests against Date.MinValue,
                                     ' so an unreadable birth date leaves the stored one untouched.
-                                    If strCX_DataNascita <> Nothing Then
-                                        .Item("cu_ddatnasc") = strCX_DataNascita
+                                    If dCX_DataNascita <> Nothing Then
+                                        .Item("cu_ddatnasc") = dCX_DataNascita
                                     End If
                                     If strCX_LuogoNascita <> "" Then
                                         .Item("cu_dcitnasc") = strCX_LuogoNascita
@@ -586,8 +586,8 @@ Partial Public Class FRMPERIGH
                                     If strPS_CittaEstero <> "" Then
                                         .Item("cu_dcitest") = strPS_CittaEstero
                                     End If
-                                    If strPS_CodiceStatoEstero <> 0 Then
-                                        .Item("cu_dcodstatest") = strPS_CodiceStatoEstero
+                                    If nPS_CodiceStatoEstero <> 0 Then
+                                        .Item("cu_dcodstatest") = nPS_CodiceStatoEstero
                                     End If
                                     If strPS_FlagConfermaDati = "S" Then
                                         .Item("cu_dflag") = "1"
@@ -687,8 +687,8 @@ Partial Public Class FRMPERIGH
                             If strCX_Sesso <> "" Then
                                 .Item("cu_dsesso") = strCX_Sesso
                             End If
-                            If strCX_DataNascita <> Nothing Then
-                                .Item("cu_ddatnasc") = strCX_DataNascita
+                            If dCX_DataNascita <> Nothing Then
+                                .Item("cu_ddatnasc") = dCX_DataNascita
                             End If
                             If strCX_LuogoNascita <> "" Then
                                 .Item("cu_dcitnasc") = strCX_LuogoNascita
@@ -732,8 +732,8 @@ Partial Public Class FRMPERIGH
                             If strPS_CittaEstero <> "" Then
                                 .Item("cu_dcitest") = strPS_CittaEstero
                             End If
-                            If strPS_CodiceStatoEstero <> 0 Then
-                                .Item("cu_dcodstatest") = strPS_CodiceStatoEstero
+                            If nPS_CodiceStatoEstero <> 0 Then
+                                .Item("cu_dcodstatest") = nPS_CodiceStatoEstero
                             End If
                             If strPS_FlagConfermaDati = "S" Then
                                 .Item("cu_dflag") = "1"
@@ -774,13 +774,13 @@ Partial Public Class FRMPERIGH
                         SalvaRigaRigh(False)
                     Else
                         strMessaggio = "Nel record è indicato Tipo Importazione='A' da aggiungere ad una specifica causale che però non è stata trovata. Verrà scartato."
-                        WriteLogImport(strErrori, bRecordValido, nCounter, strLine, strMessaggio)
+                        WriteLogImport(strErrori, bIntestazioneErrori, nCounter, strLine, strMessaggio)
                     End If
                 End If
 
             Loop While Not strRec Is Nothing
 
-            sw.Close()
+            sr.Close()
 
             grvPerc.Focus()
             ' Puts the payee grid back on the first row after the import moved it.
@@ -790,20 +790,20 @@ Partial Public Class FRMPERIGH
                 ' Log files are named after the current user, sit in oApp.Dir and are overwritten
                 ' on every run, so only the latest import's messages are kept. The source path is
                 ' written directly in front of the buffered text, with no separator.
-                srAvvisi = New StreamWriter(oApp.Dir & "\" & "BNPEM770_Avvisi_Import_" & oApp.User.Nome & ".log", False)
-                srAvvisi.WriteLine(strFile & strAvvisi.ToString)
-                srAvvisi.Flush()
-                srAvvisi.Close()
+                swAvvisi = New StreamWriter(oApp.Dir & "\" & "BNPEM770_Avvisi_Import_" & oApp.User.Nome & ".log", False)
+                swAvvisi.WriteLine(strFile & strAvvisi.ToString)
+                swAvvisi.Flush()
+                swAvvisi.Close()
                 NTSProcessStart("notepad", oApp.Dir & "\" & "BNPEM770_Avvisi_Import_" & oApp.User.Nome & ".log")
             End If
 
             ' Only errors make the function return False; warnings alone still return True. Each
             ' non-empty log is opened in Notepad before returning.
             If strErrori.Length > 0 Then
-                srErrori = New StreamWriter(oApp.Dir & "\" & "BNPEM770_Errori_Import_" & oApp.User.Nome & ".log", False)
-                srErrori.WriteLine(strFile & strErrori.ToString)
-                srErrori.Flush()
-                srErrori.Close()
+                swErrori = New StreamWriter(oApp.Dir & "\" & "BNPEM770_Errori_Import_" & oApp.User.Nome & ".log", False)
+                swErrori.WriteLine(strFile & strErrori.ToString)
+                swErrori.Flush()
+                swErrori.Close()
                 NTSProcessStart("notepad", oApp.Dir & "\" & "BNPEM770_Errori_Import_" & oApp.User.Nome & ".log")
                 Return False
             Else
@@ -815,17 +815,17 @@ Partial Public Class FRMPERIGH
             ' Each stream is closed in its own Try so a failing Close does not skip the others.
             ' After GestError the function reaches its end and returns False.
             Try
-                If sw IsNot Nothing Then sw.Close()
+                If sr IsNot Nothing Then sr.Close()
             Catch exInCloseFile As Exception
 
             End Try
             Try
-                If srErrori IsNot Nothing Then srErrori.Close()
+                If swErrori IsNot Nothing Then swErrori.Close()
             Catch exErr As Exception
 
             End Try
             Try
-                If srAvvisi IsNot Nothing Then srAvvisi.Close()
+                If swAvvisi IsNot Nothing Then swAvvisi.Close()
             Catch exAvvis As Exception
 
             End Try

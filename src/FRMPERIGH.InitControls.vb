@@ -49,9 +49,7 @@ Partial Public Class FRMPERIGH
             edIdelab.NTSSetParam(oMenu, oApp.Tr(Me, 130670975958965182, "ID Certificazione Unica"), "0", 9, 0, 999999999)
             edDescriz.NTSSetParam(oMenu, oApp.Tr(Me, 130680360592156663, "Descrizione"), 255, True)
 
-            ' The cast throws if edIdelab is not an NTSTextBox. The outer Catch then skips every
-            ' grid column setup below.
-            DirectCast(edIdelab, NTSTextBox).NTSForzaVisZoom = False
+            edIdelab.NTSForzaVisZoom = False
 
             ' Code table for the send-type combo: "cod" is the stored value and "val" is the text
             ' shown. The ordinary send is coded as a single space, not an empty string, so a
@@ -81,7 +79,7 @@ Partial Public Class FRMPERIGH
             cu_dprogr.NTSSetParamNUM(oMenu, oApp.Tr(Me, 130673493623936395, "Progressivo"), "0", 9, 0, 999999999)
 
             cu_didinviosost.NTSSetParamSTR(oMenu, oApp.Tr(Me, 130673494013032770, "Protocollo id invio"), 17, False)
-            DirectCast(cu_didinviosost, DevExpress.XtraGrid.Columns.GridColumn).AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Far
+            cu_didinviosost.AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Far
             ' Protocol progressive is at most 6 digits, from 0 to 999999.
             cu_dprotsost.NTSSetParamNUM(oMenu, oApp.Tr(Me, 130673494147051052, "Protocollo progressivo invio"), "0", 6, 0, 999999)
             ' Shows "val" and saves "cod", so the stored values are " ", "A" and "S".

@@ -57,7 +57,7 @@ Partial Public Class FRMPERIGH
     Public bOnLoadingRighe As Boolean = False
 
     ''' <summary>
-    ''' The value starts at 0 on each instance, and nothing in this class assigns it.
+    ''' The value starts at 0 on each instance; Load sets it to the certification's year.
     ''' </summary>
     Public nAnno770 As Integer = 0
 
