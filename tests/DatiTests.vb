@@ -163,18 +163,18 @@ Public Class DatiTests
         Using h As New TestHost(True)
             Certificazione(h)
             Dim cle = Entity(h)
-            Dim bA, bS As Boolean
+            Dim bTiposostA, bTiposostS As Boolean
             Dim dtt As DataTable = Nothing
-            Assert.True(cle.RitornaCURIGHE_Raggr(1, bA, bS, dtt))
+            Assert.True(cle.RitornaCURIGHE_Raggr(1, bTiposostA, bTiposostS, dtt))
             Assert.Equal(2, dtt.Rows.Count)
-            Assert.True(bA)
-            Assert.False(bS)
+            Assert.True(bTiposostA)
+            Assert.False(bTiposostS)
             Dim dtD As DataTable = Nothing
             Assert.True(cle.RitornaCURIGHE_D(dtt.Rows(1), dtD))
             Assert.Equal(40010002, CInt(dtD.Rows(0)("cu_dconto")))
             Assert.Equal("F", dtD.Rows(0)("an_persfg"))
-            Assert.False(cle.RitornaCURIGHE_Raggr(99, bA, bS, dtt))
-            Assert.False(bA)
+            Assert.False(cle.RitornaCURIGHE_Raggr(99, bTiposostA, bTiposostS, dtt))
+            Assert.False(bTiposostA)
         End Using
     End Sub
 End Class

@@ -71,6 +71,7 @@ Namespace SytaVan
 
     Public Class NTSTabPage
         Inherits DevExpress.XtraTab.XtraTabPage
+        Public Property Enable As Boolean = True
     End Class
 
     ''' <summary>

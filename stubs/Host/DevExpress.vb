@@ -320,7 +320,6 @@ End Namespace
 Namespace DevExpress.XtraTab
     Public Class XtraTabPage
         Inherits TabPage
-        Public Property Enable As Boolean = True
     End Class
 End Namespace
 

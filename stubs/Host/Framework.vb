@@ -229,7 +229,7 @@ Namespace SytaVan
 
         ''' <summary>Child programs of the host are not part of this module: the call is recorded and said.</summary>
         Public Function RunChild(ByVal strNamespace As String, ByVal strProg As String, ByVal strTitle As String, ByVal strDitta As String, ByVal s1 As String,
-                                 ByVal strBus As String, ByVal oParam As Object, ByVal s2 As String, ByVal b1 As Boolean, ByVal b2 As Boolean) As Boolean
+                                 ByVal strBus As String, ByVal oParam As Object, ByVal strComando As String, ByVal b1 As Boolean, ByVal b2 As Boolean) As Boolean
             Dim strDesc As String = strProg & " (" & strBus & ")"
             If TypeOf oParam Is CLE__CLDP Then strDesc &= " " & DirectCast(oParam, CLE__CLDP).strPar1
             ChildrenRun.Add(strDesc.Trim)
@@ -313,7 +313,7 @@ Namespace SytaVan
         Public oApp As CLE__APP
         Public oScript As INT__SCRIPT
         Public oCleComm As Object
-        Public strAnno As String = ""
+        Public strTabella As String = ""
         Public Event RemoteEvent As NTSEventHandler
 
         Public Overridable Function Init(ByRef App As CLE__APP, ByRef oScriptEngine As INT__SCRIPT, ByRef oCleLbmenu As Object, ByVal strTabella As String,
@@ -321,7 +321,7 @@ Namespace SytaVan
             oApp = App
             oScript = oScriptEngine
             oCleComm = oCleLbmenu
-            strAnno = strTabella
+            Me.strTabella = strTabella
             Return True
         End Function
 

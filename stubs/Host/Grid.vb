@@ -155,7 +155,6 @@ Namespace SytaVan
     ''' <summary>The grid's view: its columns, the current row and the row commands.</summary>
     Public Class NTSGridView
         Inherits DevExpress.XtraGrid.Views.Base.BaseView
-        Implements ISupportInitialize
         Private _allowInsert As Boolean = True
         Private _allowUpdate As Boolean = True
         Private _allowDelete As Boolean = True
@@ -179,11 +178,6 @@ Namespace SytaVan
 
         ''' <summary>Raised when the current row changes to another row.</summary>
         Public Event NTSFocusedRowChanged(ByVal sender As Object, ByVal e As DevExpress.XtraGrid.Views.Base.FocusedRowChangedEventArgs)
-
-        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
-        End Sub
-        Public Sub EndInit() Implements ISupportInitialize.EndInit
-        End Sub
 
         Public Sub NTSSetParam(ByVal oMenu As CLE__MENU, ByVal strCaption As String)
             Me.oMenu = oMenu
@@ -279,10 +273,10 @@ Namespace SytaVan
 
         Public ReadOnly Property Focused As Boolean
             Get
-                Return GridControl IsNot Nothing AndAlso (GridControl.ContainsFocus OrElse bFocusedByCode)
+                Return GridControl IsNot Nothing AndAlso (GridControl.ContainsFocus OrElse bLastFocused)
             End Get
         End Property
-        Private bFocusedByCode As Boolean
+        Private bLastFocused As Boolean
 
         ''' <summary>Focuses the grid; the view counts as focused until another grid takes focus.</summary>
         Public Sub Focus()
@@ -294,7 +288,7 @@ Namespace SytaVan
         ''' <summary>This view, and no other grid of the form, counts as focused.</summary>
         Friend Sub PrendiFuoco()
             For Each v As NTSGridView In AllViews(GridControl.FindForm)
-                v.bFocusedByCode = v Is Me
+                v.bLastFocused = v Is Me
             Next
         End Sub
 
