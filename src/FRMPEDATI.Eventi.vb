@@ -171,12 +171,10 @@ Partial Public Class FRMPEDATI
 			If Not AggiornaFrontespizio(True) Then Return
 
 			If ckStampaModello.Checked Then
-				Dim lProcess() As Process
 				' The model is shown on screen when printing is selected, so generation is refused
 				' while any AcroRD32 process is running. The name is matched without the ".exe"
 				' extension.
-				lProcess = Process.GetProcessesByName("AcroRD32")
-				If lProcess.Length > 0 Then
+				If Process.GetProcessesByName("AcroRD32").Length > 0 Then
 					oApp.MsgBoxInfo(oApp.Tr(Me, 130686418053324512, "Attenzione!" & vbCrLf & "E' stata selezionata la stampa del modello a video." & vbCrLf & _
 									"Chiudere Adobe Acrobat, prima di procedere."))
 					Return
@@ -308,7 +306,7 @@ Partial Public Class FRMPEDATI
 											   ckBfirma.Checked, _
 											   edDdatfirm.Text, _
 											   edBcodfisinter.Text, _
-											   IIf(opBimpinter_1.Checked, False, True), _
+											   Not opBimpinter_1.Checked, _
 											   edBdatimp.Text, _
 											   ckBfirmaimp.Checked) Then Return False
 

@@ -46,7 +46,7 @@ Partial Public Class FRMPEDATI
 	Public WithEvents opOrdinario As SytaVan.NTSRadioButton
 #End Region
 
-#Region "Codice originale, modificato"
+#Region "Init"
 
 	''' <summary>
 	''' Always returns True; the caller gets no failure signal from this method.

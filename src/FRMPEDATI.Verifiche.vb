@@ -170,15 +170,10 @@ Partial Public Class FRMPEDATI
     ''' </summary>
     Public Overridable Function ConvCaratteriSpeciali(ByVal strIn As String) As String
         Dim curr As Integer
-        Dim countFor1 As Integer
-        Dim countFor2 As Integer
 
         strOut = ""
 
-        countFor1 = 1
-        countFor2 = Len(strIn)
-
-        For curr = countFor1 To countFor2
+        For curr = 1 To Len(strIn)
 
             Select Case Mid(strIn, curr, 1)
                 Case "À", "Á"

@@ -79,7 +79,7 @@ Partial Public Class FRMPEDATI
     Public WithEvents edBcodfisinter As SytaVan.NTSTextBoxStr
     Public WithEvents lbBcodfisinter As SytaVan.NTSLabel
     Public WithEvents Line4 As SytaVan.NTSLabel
-    Friend WithEvents SolnonexLabel1 As SytaVan.NTSLabel
+    Friend WithEvents NtsLabel2 As SytaVan.NTSLabel
 
 #Region "Dichiarazioni"
 

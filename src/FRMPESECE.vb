@@ -123,7 +123,7 @@ Partial Public Class FRMPESECE
 
   End Sub
 
-  Public Overridable Sub FRMESECE_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+  Public Overridable Sub FRMPESECE_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
     Try
 
