@@ -21,22 +21,6 @@ Partial Class FRMPEIMPO
     Public WithEvents barDockControlBottom As DevExpress.XtraBars.BarDockControl
     Public WithEvents barDockControlLeft As DevExpress.XtraBars.BarDockControl
     Public WithEvents barDockControlRight As DevExpress.XtraBars.BarDockControl
-    Public WithEvents GridColumn1_259_1 As SytaVan.NTSGridColumn
-    Public WithEvents GridColumn1_649_2 As SytaVan.NTSGridColumn
-    Public WithEvents GridColumn1_993_3 As SytaVan.NTSGridColumn
-    Public WithEvents GridColumn1_368_4 As SytaVan.NTSGridColumn
-    Public WithEvents GridColumn1_759_5 As SytaVan.NTSGridColumn
-    Public WithEvents GridColumn1_134_6 As SytaVan.NTSGridColumn
-    Public WithEvents GridColumn1_477_7 As SytaVan.NTSGridColumn
-    Public WithEvents GridColumn1_852_8 As SytaVan.NTSGridColumn
-    Public WithEvents GridColumn1_212_9 As SytaVan.NTSGridColumn
-    Public WithEvents GridColumn1_602_10 As SytaVan.NTSGridColumn
-    Public WithEvents GridColumn1_993_11 As SytaVan.NTSGridColumn
-    Public WithEvents GridColumn1_368_12 As SytaVan.NTSGridColumn
-    Public WithEvents GridColumn1_743_13 As SytaVan.NTSGridColumn
-    Public WithEvents GridColumn1_87_14 As SytaVan.NTSGridColumn
-    Public WithEvents GridColumn1_477_15 As SytaVan.NTSGridColumn
-    Public WithEvents GridColumn1_915_16 As SytaVan.NTSGridColumn
     Public WithEvents tlbImportaFile As SytaVan.NTSBarButtonItem
     Public WithEvents pnImpo As SytaVan.NTSPanel
     Public WithEvents lbFile As SytaVan.NTSLabel

@@ -25,7 +25,6 @@ Partial Class FRMPERIGH
   Public WithEvents cu_hprritenutdit As SytaVan.NTSGridColumn
   Public WithEvents cu_hprritenutper As SytaVan.NTSGridColumn
   Public WithEvents cu_hsperimb As SytaVan.NTSGridColumn
-  Public WithEvents GridColumn1_807_23 As SytaVan.NTSGridColumn
   Public WithEvents cu_hritrimb As SytaVan.NTSGridColumn
   Public WithEvents tlbFrontespizio As SytaVan.NTSBarButtonItem
   Public WithEvents pnPerc As SytaVan.NTSPanel
@@ -56,10 +55,7 @@ Partial Class FRMPERIGH
   Public WithEvents cu_dcitest As SytaVan.NTSGridColumn
   Public WithEvents cu_dindirest As SytaVan.NTSGridColumn
   Public WithEvents cu_dcodstatest As SytaVan.NTSGridColumn
-  Public WithEvents GridColumn1_125_4 As SytaVan.NTSGridColumn
-  Public WithEvents GridColumn1_826_5 As SytaVan.NTSGridColumn
   Public WithEvents tlbZoom As SytaVan.NTSBarButtonItem
-  Public WithEvents GridColumn1_494_0 As SytaVan.NTSGridColumn
   Public WithEvents xx_seleziona As SytaVan.NTSGridColumn
   Public WithEvents tlbSelAll As SytaVan.NTSBarButtonItem
   Public WithEvents tlbDesAll As SytaVan.NTSBarButtonItem

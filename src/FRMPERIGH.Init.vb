@@ -30,14 +30,6 @@ Partial Public Class FRMPERIGH
     Public WithEvents cu_himpaltricontrib As SytaVan.NTSGridColumn
     Public WithEvents cu_hcontribdovuti As SytaVan.NTSGridColumn
     Public WithEvents cu_hcontribversati As SytaVan.NTSGridColumn
-    Public WithEvents GridColumn1_855_35 As SytaVan.NTSGridColumn
-    Public WithEvents GridColumn1_292_36 As SytaVan.NTSGridColumn
-    Public WithEvents GridColumn1_714_37 As SytaVan.NTSGridColumn
-    Public WithEvents GridColumn1_105_38 As SytaVan.NTSGridColumn
-    Public WithEvents GridColumn1_480_39 As SytaVan.NTSGridColumn
-    Public WithEvents GridColumn1_886_40 As SytaVan.NTSGridColumn
-    Public WithEvents GridColumn1_246_41 As SytaVan.NTSGridColumn
-    Public WithEvents GridColumn1_652_42 As SytaVan.NTSGridColumn
     Public WithEvents cu_hcfdebitoreprinc1 As SytaVan.NTSGridColumn
     Public WithEvents cu_hsommeerogate1 As SytaVan.NTSGridColumn
     Public WithEvents cu_hritenuteoperate1 As SytaVan.NTSGridColumn
@@ -46,14 +38,6 @@ Partial Public Class FRMPERIGH
     Public WithEvents cu_hsommeerogate2 As SytaVan.NTSGridColumn
     Public WithEvents cu_hritenuteoperate2 As SytaVan.NTSGridColumn
     Public WithEvents cu_hritnonoperate2 As SytaVan.NTSGridColumn
-    Public WithEvents GridColumn1_860_43 As SytaVan.NTSGridColumn
-    Public WithEvents GridColumn1_250_44 As SytaVan.NTSGridColumn
-    Public WithEvents GridColumn1_578_45 As SytaVan.NTSGridColumn
-    Public WithEvents GridColumn1_969_46 As SytaVan.NTSGridColumn
-    Public WithEvents GridColumn1_313_47 As SytaVan.NTSGridColumn
-    Public WithEvents GridColumn1_703_48 As SytaVan.NTSGridColumn
-    Public WithEvents GridColumn1_63_49 As SytaVan.NTSGridColumn
-    Public WithEvents GridColumn1_438_50 As SytaVan.NTSGridColumn
     Public WithEvents cu_hsommecorrespr As SytaVan.NTSGridColumn
     Public WithEvents cu_hritenoperespr As SytaVan.NTSGridColumn
     Public WithEvents cu_hindensommecorr As SytaVan.NTSGridColumn
@@ -62,7 +46,6 @@ Partial Public Class FRMPERIGH
     Public WithEvents cu_hindenesritenute As SytaVan.NTSGridColumn
     Public WithEvents cu_haltreindennsomme As SytaVan.NTSGridColumn
     Public WithEvents cu_haltreindennritenute As SytaVan.NTSGridColumn
-    Public WithEvents GridColumn1_728_28 As SytaVan.NTSGridColumn
     Public WithEvents cu_ds As SytaVan.NTSGridColumn
     Public WithEvents cu_dschumacker As SytaVan.NTSGridColumn
 
